@@ -1,0 +1,55 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents par_list As System.Windows.Forms.GroupBox
+    Friend WithEvents param_section As System.Windows.Forms.Button
+    Friend WithEvents observations_section As System.Windows.Forms.Button
+    Friend WithEvents par_ranges As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents par2 As System.Windows.Forms.CheckBox
+    Friend WithEvents par1 As System.Windows.Forms.CheckBox
+    Friend WithEvents settings_section As System.Windows.Forms.Button
+    Friend WithEvents par18 As System.Windows.Forms.CheckBox
+    Friend WithEvents par17 As System.Windows.Forms.CheckBox
+    Friend WithEvents par16 As System.Windows.Forms.CheckBox
+    Friend WithEvents par15 As System.Windows.Forms.CheckBox
+    Friend WithEvents par14 As System.Windows.Forms.CheckBox
+    Friend WithEvents par13 As System.Windows.Forms.CheckBox
+    Friend WithEvents par12 As System.Windows.Forms.CheckBox
+    Friend WithEvents par11 As System.Windows.Forms.CheckBox
+    Friend WithEvents par10 As System.Windows.Forms.CheckBox
+    Friend WithEvents par9 As System.Windows.Forms.CheckBox
+    Friend WithEvents par8 As System.Windows.Forms.CheckBox
+    Friend WithEvents par7 As System.Windows.Forms.CheckBox
+    Friend WithEvents par6 As System.Windows.Forms.CheckBox
+    Friend WithEvents par5 As System.Windows.Forms.CheckBox
+    Friend WithEvents par4 As System.Windows.Forms.CheckBox
+    Friend WithEvents par3 As System.Windows.Forms.CheckBox
+    Friend WithEvents label_par_2 As System.Windows.Forms.Label
+    Friend WithEvents label_par_1 As System.Windows.Forms.Label
+    Friend WithEvents max_1 As System.Windows.Forms.TextBox
+    Friend WithEvents min_1 As System.Windows.Forms.TextBox
+    Friend WithEvents max_2 As System.Windows.Forms.TextBox
+    Friend WithEvents min_2 As System.Windows.Forms.TextBox
+    Friend WithEvents label_par_4 As System.Windows.Forms.Label
+    Friend WithEvents label_par_3 As System.Windows.Forms.Label
+    Friend WithEvents max_label As System.Windows.Forms.Label
+    Friend WithEvents min_label As System.Windows.Forms.Label
+    Friend WithEvents max_4 As System.Windows.Forms.TextBox
+    Friend WithEvents max_3 As System.Windows.Forms.TextBox
+    Friend WithEvents min_4 As System.Windows.Forms.TextBox
+    Friend WithEvents min_3 As System.Windows.Forms.TextBox
+    Friend WithEvents chg_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents chg_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents chg_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents chg_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents change_type_label As System.Windows.Forms.Label
+    Friend WithEvents ticker As System.Windows.Forms.Timer
+    Friend WithEvents max_13 As System.Windows.Forms.TextBox
+    Friend WithEvents min_13 As System.Windows.Forms.TextBox
+    Friend WithEvents min_6 As System.Windows.Forms.TextBox
+    Friend WithEvents max_8 As System.Windows.Forms.TextBox
+    Friend WithEvents min_9 As System.Windows.Forms.TextBox
+    Friend WithEvents max_12 As System.Windows.Forms.TextBox
+    Friend WithEvents max_10 As System.Windows.Forms.TextBox
+End Class
