@@ -49,6 +49,14 @@ Partial Public Class main
         Public Property temp_ts As Dictionary(Of String, Double) = New Dictionary(Of String, Double)
     End Class
 
+    ''' <summary>
+    ''' The seconds a status message stays up: show_message's timeout in ticks of ticker.
+    ''' </summary>
+    Public Enum Screen_Message_Type
+        OK = 3
+        warning = 5
+    End Enum
+
 #Region "DELEGATES AND SHIT"
     Private Delegate Sub InvokeWithString(ByVal [text] As String)
 #End Region

@@ -25,11 +25,11 @@ Partial Public Class main
     ''' Only the project section is flagged active when the form starts; the other four sections
     ''' start False.
     ''' </summary>
-    Dim prj_section_active As Boolean = True
-    Dim par_section_active As Boolean = False
-    Dim obs_section_active As Boolean = False
-    Dim set_section_active As Boolean = False
-    Dim run_section_active As Boolean = False 'Determine active section and pane.
+    Public prj_section_active As Boolean = True
+    Public par_section_active As Boolean = False
+    Public obs_section_active As Boolean = False
+    Public set_section_active As Boolean = False
+    Public run_section_active As Boolean = False 'Determine active section and pane.
 
     ''' <summary>
     ''' Both save flags and editing_par_limits start False, so nothing counts as changed until
@@ -306,7 +306,7 @@ Partial Public Class main
     ''' observation_instance when read, and a wrong cast fails only at run time. Both lists start
     ''' empty; declaring the parameter fields above does not add them here.
     ''' </summary>
-    Dim all_parameters As New ArrayList 'Hold all the parameters in the program. Use later to match and create the calibration.cal file output.
+    Public all_parameters As New ArrayList 'Hold all the parameters in the program. Use later to match and create the calibration.cal file output.
     Dim all_observations As New ArrayList 'Holds all the observation in the project.
 
     Private isMouseDown As Boolean = False
@@ -324,7 +324,7 @@ Partial Public Class main
     Dim line_8_should_have_obs As Boolean = False
     Dim line_9_should_have_obs As Boolean = False
 
-    Dim activate_de As Boolean = True
+    Public activate_de As Boolean = True
     Dim refresh_trigger As Integer = 1000
     Dim refresher As Integer = 10
     Dim current_last_number As Integer = 10

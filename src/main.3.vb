@@ -6,7 +6,6 @@ Partial Public Class main
     'this file manages the main window GUI, updating it and switching between sections
 
     'this is for giving a status message in the main window
-    Dim messagetimeout As Integer
 
 
     Private Sub ticker_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ticker.Tick

@@ -11,7 +11,6 @@ Partial Public Class main
 
     'FORM CONTROL VARS
     'These are variables that will be used for form control - visibility etc. 
-    Dim messagetimeout As Integer
 
     'CAL.PARM PARAMS 
     'These variables will hold all parameters
