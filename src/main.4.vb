@@ -403,4 +403,7 @@ Partial Public Class main
     Private Sub min_11_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_11.KeyPress
         If Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) And e.KeyChar <> "." And e.KeyChar <> "-" Then e.Handled = True
     End Sub
+    Private Sub max_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles max_1.KeyPress, max_2.KeyPress, max_3.KeyPress, max_4.KeyPress, max_5.KeyPress, max_6.KeyPress, max_7.KeyPress, max_8.KeyPress, max_9.KeyPress, max_10.KeyPress, max_11.KeyPress, max_12.KeyPress, max_13.KeyPress, min_12.KeyPress, min_13.KeyPress
+        min_1_KeyPress(sender, e)
+    End Sub
 End Class

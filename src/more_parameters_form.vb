@@ -148,6 +148,7 @@ Public Class more_parameters_form
             End If
         Next
         main.refresh_active(main.all_parameters, False)
+        main.update_GUI_pars()
         main.activate_de = True
         main.save_par.PerformClick()
 

@@ -2,6 +2,8 @@ Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs each test body on one UI thread with its own message loop, as the program runs, and
 ''' answers the modal dialogs that the code under test opens.
@@ -44,6 +46,9 @@ Public Module Harness
     ''' </summary>
     Public Function OpenMain(Optional ByVal theme As String = "red") As main
         My.MyProject.Forms.main = Nothing
+        My.MyProject.Forms.more_parameters_form = Nothing
+        My.MyProject.Forms.settings = Nothing
+        My.MyProject.Forms.set_new_txt = Nothing
         My.Settings.Reload()
         For Each name In {"txt_in_out_dir", "recent1", "recent2", "recent3", "recent4", "recent5"}
             My.Settings(name) = ""
@@ -53,6 +58,10 @@ Public Module Harness
         form.Show()
         Pump()
         Return form
+    End Function
+
+    Public Function Parameter(ByVal form As main, ByVal name As String) As main.parameter
+        Return form.all_parameters.Cast(Of main.parameter)().First(Function(p) p.name = name)
     End Function
 
     Public Sub Pump(Optional ByVal milliseconds As Integer = 0)
@@ -119,6 +128,44 @@ Public Module Harness
                    Return open.DialogResult
                End Function
     End Function
+
+    ''' <summary>
+    ''' A TxtInOut folder with file.cio and print.prt as the model writes them, in CRLF lines.
+    ''' </summary>
+    Public Function NewTxtInOut() As String
+        Dim folder As String = NewFolder()
+        IO.File.WriteAllText(IO.Path.Combine(folder, "file.cio"), "file.cio: written by the model" & vbCrLf &
+            "simulation        time.sim          print.prt         object.prt" & vbCrLf &
+            "chg               cal_parms.cal     null              null" & vbCrLf)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "print.prt"), "print.prt: written by the model" & vbCrLf &
+            "objects                   daily       monthly        yearly         avann" & vbCrLf &
+            "channel_sd                   n             n             n             n" & vbCrLf)
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' Writes a project file for a new TxtInOut folder, with the given elements before its settings.
+    ''' </summary>
+    Public Function NewProjectFile(Optional ByVal name As String = "demo", Optional ByVal elements As String = "", Optional ByVal runs As Integer = 100) As String
+        Dim folder As String = NewTxtInOut()
+        Dim ipj As String = IO.Path.Combine(folder, name & ".ipj")
+        IO.File.WriteAllText(ipj, "<IPEAT_plus_Project><project_id id=""prj_info""><PrjName>" & name & "</PrjName><TxtInOutDir>" & folder &
+            "</TxtInOutDir></project_id>" & elements & "<calibration_settings id=""settings""><objective_function>nse</objective_function>" &
+            "<total_years_sim>7</total_years_sim><starting_year>1979</starting_year><warm_up>2</warm_up><time_step>0</time_step>" &
+            "<starting_pars>0</starting_pars><pertubation_factor>0.2</pertubation_factor><number_of_runs>" & runs & "</number_of_runs>" &
+            "<restart_mechanism>0</restart_mechanism></calibration_settings></IPEAT_plus_Project>")
+        Return ipj
+    End Function
+
+    ''' <summary>
+    ''' Opens a project as a user does: Open Existing, the project file's path, Open.
+    ''' </summary>
+    Public Sub OpenProject(ByVal form As main, ByVal ipj As String)
+        form.open_project_button.PerformClick()
+        form.txtinout_path.Text = ipj
+        form.open_prj_button.PerformClick()
+        Pump()
+    End Sub
 
     ''' <summary>
     ''' A new empty folder for one test.
