@@ -486,6 +486,7 @@ Partial Public Class main
         obj_fun_label.ForeColor = theme_colour
         cal_period_label.ForeColor = theme_colour
         side_accent.BackColor = accent_colour
+        show_recent_projects()
 
     End Sub
     Sub uncheck_all_pars()

@@ -611,6 +611,22 @@ Partial Public Class main
         Else
             recent_ticker.Stop()
         End If
+        show_recent_projects()
+    End Sub
+
+    ''' <summary>
+    ''' Shows each stored recent project on its button, name and project file, with its remove
+    ''' button beside it; the buttons of an empty entry are hidden.
+    ''' </summary>
+    Sub show_recent_projects()
+        Dim entries() As String = {My.Settings.recent1, My.Settings.recent2, My.Settings.recent3, My.Settings.recent4, My.Settings.recent5}
+        Dim buttons() As Button = {recent_bu_1, recent_bu_2, recent_bu_3, recent_bu_4, recent_bu_5}
+        Dim removers() As Button = {rr1, rr2, rr3, rr4, rr5}
+        For i As Integer = 0 To 4
+            buttons(i).Text = entries(i).Replace(",", "    ")
+            buttons(i).Visible = entries(i) <> ""
+            removers(i).Visible = entries(i) <> ""
+        Next
     End Sub
 
     ''' <summary>

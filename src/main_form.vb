@@ -183,7 +183,10 @@ Partial Public Class main
                 My.Settings.txt_in_out_dir = open_file_txtinout_path
 
 
-                'parameters
+                'parameters: only those in the file stay activated
+                For i = 0 To all_parameters.Count - 1
+                    all_parameters(i).activated = False
+                Next
                 For Each elem In doc.Descendants("parameter")
                     For i = 0 To all_parameters.Count - 1
                         ' Parameters are matched by name. A name in the file that no parameter
@@ -322,12 +325,22 @@ Partial Public Class main
         End If
 
     End Sub
+    ''' <summary>
+    ''' Puts the project at the top of the recent list as "name,path". An entry for the same project
+    ''' file is dropped, the others move down, and the oldest past the fifth falls off.
+    ''' </summary>
     Sub add_recent_projects(ByVal nm, ByVal pth)
-
-        If nm = My.Settings.recent2.Split(",")(0) Then
-
-        End If
-
+        Dim recents As New List(Of String) From {nm & "," & pth}
+        For Each entry As String In {My.Settings.recent1, My.Settings.recent2, My.Settings.recent3, My.Settings.recent4, My.Settings.recent5}
+            If entry <> "" AndAlso Not entry.EndsWith("," & pth) Then recents.Add(entry)
+        Next
+        recents.AddRange({"", "", "", ""})
+        My.Settings.recent1 = recents(0)
+        My.Settings.recent2 = recents(1)
+        My.Settings.recent3 = recents(2)
+        My.Settings.recent4 = recents(3)
+        My.Settings.recent5 = recents(4)
+        show_recent_projects()
     End Sub
 
     Public Sub check_active(ByVal par_list)

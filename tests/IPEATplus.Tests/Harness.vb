@@ -64,6 +64,13 @@ Public Module Harness
         Return form.all_parameters.Cast(Of main.parameter)().First(Function(p) p.name = name)
     End Function
 
+    ''' <summary>
+    ''' A private field of the main form, read as the code under test left it.
+    ''' </summary>
+    Public Function Field(ByVal form As main, ByVal name As String) As Object
+        Return GetType(main).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    End Function
+
     Public Sub Pump(Optional ByVal milliseconds As Integer = 0)
         Dim until As DateTime = DateTime.Now.AddMilliseconds(milliseconds)
         Do
