@@ -285,7 +285,10 @@ Partial Public Class main
         If par18.Checked Then cur_par_name = par18.Text
         update_GUI_pars()
     End Sub
-    Private Sub set_new_dir_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub txt_dir_label_start_VisibleChanged(sender As Object, e As EventArgs) Handles txt_dir_label_start.VisibleChanged
+        set_new_dir.Visible = txt_dir_label_start.Visible
+    End Sub
+    Private Sub set_new_dir_Click(sender As System.Object, e As System.EventArgs) Handles set_new_dir.Click
         ' The dialog path box is filled from the stored txt_in_out_dir setting before the dialog
         ' is shown.
         My.Forms.set_new_txt.path_.Text = My.Settings.txt_in_out_dir

@@ -56,6 +56,7 @@ Partial Class main
     Friend WithEvents current_txt_in_out As Label
     Friend WithEvents project_file_name As Label
     Friend WithEvents txt_dir_label_start As Label
+    Friend WithEvents set_new_dir As Button
     Friend WithEvents current_proj_heading_label As Label
     Friend WithEvents recent_ticker As Timer
     Friend WithEvents settings_window As Button

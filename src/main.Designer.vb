@@ -240,6 +240,7 @@ Partial Class main
         Me.current_txt_in_out = New System.Windows.Forms.Label()
         Me.project_file_name = New System.Windows.Forms.Label()
         Me.txt_dir_label_start = New System.Windows.Forms.Label()
+        Me.set_new_dir = New System.Windows.Forms.Button()
         Me.current_proj_heading_label = New System.Windows.Forms.Label()
         Me.recent_ticker = New System.Windows.Forms.Timer(Me.components)
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
@@ -3078,6 +3079,17 @@ Partial Class main
         Me.txt_dir_label_start.TabIndex = 103
         Me.txt_dir_label_start.Text = "Label2"
         '
+        'set_new_dir
+        '
+        Me.set_new_dir.Location = New System.Drawing.Point(590, 464)
+        Me.set_new_dir.Margin = New System.Windows.Forms.Padding(6)
+        Me.set_new_dir.Name = "set_new_dir"
+        Me.set_new_dir.Size = New System.Drawing.Size(130, 44)
+        Me.set_new_dir.TabIndex = 107
+        Me.set_new_dir.Text = "Change"
+        Me.set_new_dir.UseVisualStyleBackColor = True
+        Me.set_new_dir.Visible = False
+        '
         'current_proj_heading_label
         '
         Me.current_proj_heading_label.AutoSize = True
@@ -3133,6 +3145,7 @@ Partial Class main
         Me.Controls.Add(Me.current_proj_heading_label)
         Me.Controls.Add(Me.project_name_label)
         Me.Controls.Add(Me.txt_dir_label_start)
+        Me.Controls.Add(Me.set_new_dir)
         Me.Controls.Add(Me.current_txt_in_out)
         Me.Controls.Add(Me.slogan_p2)
         Me.Controls.Add(Me.project_file_name)

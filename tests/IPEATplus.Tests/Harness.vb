@@ -137,6 +137,16 @@ Public Module Harness
     End Function
 
     ''' <summary>
+    ''' Picks path in a folder dialog and presses OK.
+    ''' </summary>
+    Public Function ChooseFolder(ByVal dialog As FolderBrowserDialog, ByVal path As String) As Func(Of Form, DialogResult)
+        Return Function(open As Form)
+                   GetType(FolderBrowserDialog).GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dialog, path)
+                   Return DialogResult.OK
+               End Function
+    End Function
+
+    ''' <summary>
     ''' A TxtInOut folder with file.cio and print.prt as the model writes them, in CRLF lines.
     ''' </summary>
     Public Function NewTxtInOut() As String

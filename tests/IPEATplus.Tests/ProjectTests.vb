@@ -168,3 +168,30 @@ Public Class ProjectTests
              End Sub)
     End Sub
 End Class
+
+Public Class SetNewTxtInOutTests
+    <Fact>
+    Public Sub Change_button_opens_the_dialog_which_stores_the_chosen_folder()
+        OnUI(Sub()
+                 Dim form As main = OpenMain()
+                 Dim ipj As String = NewProjectFile()
+                 OpenProject(form, ipj)
+                 Assert.True(form.set_new_dir.Visible)
+                 form.set_new_dir.PerformClick()
+                 Pump()
+                 Dim dialog As set_new_txt = My.MyProject.Forms.set_new_txt
+                 Assert.True(dialog.Visible)
+                 Assert.Equal(IO.Path.GetDirectoryName(ipj), dialog.path_.Text)
+                 Dim other As String = NewFolder()
+                 Using Answer(ChooseFolder(dialog.Folder_Selection, other))
+                     dialog.browse.PerformClick()
+                 End Using
+                 Assert.Equal(other, dialog.path_.Text)
+                 dialog.save_button.PerformClick()
+                 Assert.Equal(other, My.Settings.txt_in_out_dir)
+                 Assert.True(dialog.IsDisposed)
+                 form.param_section.PerformClick()
+                 Assert.False(form.set_new_dir.Visible)
+             End Sub)
+    End Sub
+End Class
