@@ -145,6 +145,8 @@ Partial Public Class main
     ''' already active nothing changes, but row visibility is still recomputed.
     ''' </summary>
     Public Sub add_obs()
+        ' The rows' entries are kept in their observations before the rows are laid out anew.
+        Call should_have_observations(9) : save_obs_data = True : Call update_GUI_obs() : save_obs_data = False
         For obs_number = 0 To all_observations.Count - 1
 
             If all_observations(obs_number).activated = False Then
@@ -204,6 +206,7 @@ Partial Public Class main
     ''' active_obs keeps growing past index_value after the match.
     ''' </summary>
     Public Sub remove_obs_index(ByVal index_value)
+        Call should_have_observations(9) : save_obs_data = True : Call update_GUI_obs() : save_obs_data = False
         Dim active_obs As Integer = 0
         For obs_number = 0 To all_observations.Count - 1
 
@@ -242,20 +245,7 @@ Partial Public Class main
     End Sub
 
     Private Sub obs_add_remove_2_Click(sender As Object, e As EventArgs) Handles obs_add_remove_2.Click
-        ' Row k passes k - 1 as the position among activated entries that remove_obs_index
-        ' expects.
-        Call remove_obs_index(1)
-        Call refresh_observed(all_observations)
-        save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
-        If observation_type_9.Visible = True Then
-            more_observation_lines.Visible = True
-        Else
-            more_observation_lines.Visible = False
-        End If
-    End Sub
-
-
-    Private Sub obs_add_remove_3_Click(sender As Object, e As EventArgs) Handles obs_add_remove_3.Click
+        ' Row k passes k, its position among activated entries, as remove_obs_index expects.
         Call remove_obs_index(2)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
@@ -267,7 +257,7 @@ Partial Public Class main
     End Sub
 
 
-    Private Sub obs_add_remove_4_Click(sender As Object, e As EventArgs) Handles obs_add_remove_4.Click
+    Private Sub obs_add_remove_3_Click(sender As Object, e As EventArgs) Handles obs_add_remove_3.Click
         Call remove_obs_index(3)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
@@ -278,7 +268,8 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub obs_add_remove_5_Click(sender As Object, e As EventArgs) Handles obs_add_remove_5.Click
+
+    Private Sub obs_add_remove_4_Click(sender As Object, e As EventArgs) Handles obs_add_remove_4.Click
         Call remove_obs_index(4)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
@@ -289,7 +280,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub obs_add_remove_6_Click(sender As Object, e As EventArgs) Handles obs_add_remove_6.Click
+    Private Sub obs_add_remove_5_Click(sender As Object, e As EventArgs) Handles obs_add_remove_5.Click
         Call remove_obs_index(5)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
@@ -300,7 +291,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub obs_add_remove_7_Click(sender As Object, e As EventArgs) Handles obs_add_remove_7.Click
+    Private Sub obs_add_remove_6_Click(sender As Object, e As EventArgs) Handles obs_add_remove_6.Click
         Call remove_obs_index(6)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
@@ -311,7 +302,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub obs_add_remove_8_Click(sender As Object, e As EventArgs) Handles obs_add_remove_8.Click
+    Private Sub obs_add_remove_7_Click(sender As Object, e As EventArgs) Handles obs_add_remove_7.Click
         Call remove_obs_index(7)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
@@ -322,8 +313,19 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub obs_add_remove_9_Click(sender As Object, e As EventArgs) Handles obs_add_remove_9.Click
+    Private Sub obs_add_remove_8_Click(sender As Object, e As EventArgs) Handles obs_add_remove_8.Click
         Call remove_obs_index(8)
+        Call refresh_observed(all_observations)
+        save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
+        If observation_type_9.Visible = True Then
+            more_observation_lines.Visible = True
+        Else
+            more_observation_lines.Visible = False
+        End If
+    End Sub
+
+    Private Sub obs_add_remove_9_Click(sender As Object, e As EventArgs) Handles obs_add_remove_9.Click
+        Call remove_obs_index(9)
         Call refresh_observed(all_observations)
         save_obs_data = True : Call update_GUI_obs() : save_obs_data = False : Call update_GUI_obs()
         If observation_type_9.Visible = True Then

@@ -45,7 +45,7 @@ Partial Public Class main
         'WRITE TIME.SIM
         Dim timeSim_text As String = "time.sim: written by " & My.Settings.title_bar_text & My.Settings.version & vbNewLine &
         "day_start  yrc_start   day_end   yrc_end      step " & vbNewLine &
-            "        0       " & year_start.ToString & "         0      " & (year_start + year_simulated - 1).ToString & "         " & timestep_combo.SelectedIndex.ToString & " "
+            "        0       " & Val(starting_year.Text).ToString & "         0      " & (Val(starting_year.Text) + Val(total_sim_years.Text) - 1).ToString & "         " & timestep_combo.SelectedIndex.ToString & " "
 
         write_to(My.Settings.txt_in_out_dir & "\time.sim", timeSim_text)
 
