@@ -26,7 +26,7 @@ Partial Public Class main
 
         End Try
         status_message.Text = ""
-        psi = New System.Diagnostics.ProcessStartInfo("C:\SWAT\IPEAT+\IPEAT_plus_cal.exe")
+        psi = New System.Diagnostics.ProcessStartInfo(My.Settings.engine_path)
         Encoding.GetEncoding(CultureInfo.CurrentUICulture.TextInfo.OEMCodePage)
         'Redirect the output to a stream
         With psi
@@ -65,7 +65,7 @@ Partial Public Class main
 
         End Try
         status_message.Text = ""
-        psi = New System.Diagnostics.ProcessStartInfo("C:\SWAT\IPEAT+\IPEAT_plus_cal.exe")
+        psi = New System.Diagnostics.ProcessStartInfo(My.Settings.engine_path)
         Encoding.GetEncoding(CultureInfo.CurrentUICulture.TextInfo.OEMCodePage)
         'Redirect the output to a stream
         With psi

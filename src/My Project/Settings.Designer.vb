@@ -138,6 +138,15 @@ Namespace My
                 Return CType(Me("title_bar_text"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("C:\SWAT\IPEAT+\IPEAT_plus_cal.exe")> _
+        Public ReadOnly Property engine_path() As String
+            Get
+                Return CType(Me("engine_path"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

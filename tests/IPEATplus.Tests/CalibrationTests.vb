@@ -1,10 +1,4 @@
 Public Class ObservationTests
-    Private Shared Function Csv(ByVal ParamArray lines() As String) As String
-        Dim file As String = IO.Path.Combine(NewFolder(), "obs.csv")
-        IO.File.WriteAllLines(file, lines)
-        Return file
-    End Function
-
     <Fact>
     Public Sub Rows_are_added_and_removed_and_save_reads_each_file()
         OnUI(Sub()
@@ -17,11 +11,11 @@ Public Class ObservationTests
                  form.obs_add_remove_1.PerformClick()
                  Assert.True(form.observation_file_3.Visible)
                  form.object_number_1.Text = "4"
-                 form.observation_file_1.Text = Csv("date,flow", "01/01/1981,2.5", "02/01/1981,3")
+                 form.observation_file_1.Text = NewCsv("date,flow", "01/01/1981,2.5", "02/01/1981,3")
                  form.object_type_2.SelectedIndex = 2
                  form.object_number_2.Text = "9"
                  form.observation_type_2.SelectedIndex = 1
-                 form.observation_file_2.Text = Csv("05/03/1982,7")
+                 form.observation_file_2.Text = NewCsv("05/03/1982,7")
                  form.obs_add_remove_3.PerformClick()
                  Assert.False(form.observation_file_3.Visible)
                  Assert.Equal({"4", "HRU", "9"}, {form.object_number_1.Text, form.object_type_2.Text, form.object_number_2.Text})
@@ -58,7 +52,7 @@ Public Class ObservationTests
                      form.save_obs.PerformClick()
                      form.observation_file_1.Text = "/no/such/file.csv"
                      form.save_obs.PerformClick()
-                     form.observation_file_1.Text = Csv("01/01/1981,2")
+                     form.observation_file_1.Text = NewCsv("01/01/1981,2")
                      form.object_number_1.Text = "x1"
                      form.save_obs.PerformClick()
                      Assert.Equal({"Missing Observation File|Please select observations file" & vbCrLf & "for Reach 1"}, log.Seen.Take(2).Distinct())
@@ -115,8 +109,7 @@ Public Class FinishSetupTests
     Public Sub Finish_setup_writes_the_engine_files_into_the_txtinout_folder()
         OnUI(Sub()
                  Dim form As main = OpenMain()
-                 Dim csv As String = IO.Path.Combine(NewFolder(), "obs.csv")
-                 IO.File.WriteAllLines(csv, {"date,flow", "01/01/1981,2.5", "01/01/1980,9"})
+                 Dim csv As String = NewCsv("date,flow", "01/01/1981,2.5", "01/01/1980,9")
                  Dim ipj As String = NewProjectFile("demo", "<selected_parameters><parameter name=""cn2""><chgtyp>0</chgtyp><min>-20</min><max>20</max></parameter></selected_parameters>" &
                      "<selected_observations><observation_instance><model_object>0</model_object><object_number>3</object_number><obs_file>" & csv &
                      "</obs_file><obs_variable>1</obs_variable></observation_instance></selected_observations>")

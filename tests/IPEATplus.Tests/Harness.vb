@@ -30,13 +30,14 @@ Public Module Harness
             End If
         End SyncLock
         Dim failure As Exception = Nothing
-        ui.Invoke(New MethodInvoker(Sub()
-                                        Try
-                                            body()
-                                        Catch ex As Exception
-                                            failure = ex
-                                        End Try
-                                    End Sub))
+        Dim call_ As IAsyncResult = ui.BeginInvoke(New MethodInvoker(Sub()
+                                                                         Try
+                                                                             body()
+                                                                         Catch ex As Exception
+                                                                             failure = ex
+                                                                         End Try
+                                                                     End Sub))
+        If Not call_.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("the UI thread is still busy, perhaps in a dialog nobody answers")
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -183,6 +184,15 @@ Public Module Harness
         form.open_prj_button.PerformClick()
         Pump()
     End Sub
+
+    ''' <summary>
+    ''' An observation CSV file with the given lines, in a folder of its own.
+    ''' </summary>
+    Public Function NewCsv(ByVal ParamArray lines() As String) As String
+        Dim file As String = IO.Path.Combine(NewFolder(), "obs.csv")
+        IO.File.WriteAllLines(file, lines)
+        Return file
+    End Function
 
     ''' <summary>
     ''' A new empty folder for one test.

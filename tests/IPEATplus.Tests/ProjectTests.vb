@@ -5,12 +5,6 @@ Public Class ProjectTests
             "<obs_file>" & csv & "</obs_file><obs_variable>1</obs_variable></observation_instance></selected_observations>"
     End Function
 
-    Private Shared Function Csv(ByVal folder As String) As String
-        Dim file As String = IO.Path.Combine(folder, "flow.csv")
-        IO.File.WriteAllLines(file, {"date,flow", "01/01/1981,2.5", "02/01/1981,3"})
-        Return file
-    End Function
-
     <Fact>
     Public Sub New_project_writes_the_project_file_with_default_settings()
         OnUI(Sub()
@@ -61,7 +55,7 @@ Public Class ProjectTests
     Public Sub Open_existing_brings_back_parameters_observations_and_settings()
         OnUI(Sub()
                  Dim form As main = OpenMain()
-                 Dim ipj As String = NewProjectFile("beta", Observation(Csv(NewFolder())))
+                 Dim ipj As String = NewProjectFile("beta", Observation(NewCsv("date,flow", "01/01/1981,2.5", "02/01/1981,3")))
                  OpenProject(form, ipj)
                  Assert.Equal("beta opened successfully", form.status_message.Text)
                  Assert.Equal("beta", form.project_file_name.Text)
@@ -95,7 +89,7 @@ Public Class ProjectTests
         OnUI(Sub()
                  Dim form As main = OpenMain()
                  Dim ipj As String = NewProjectFile("gamma")
-                 Dim csv_file As String = Csv(NewFolder())
+                 Dim csv_file As String = NewCsv("date,flow", "01/01/1981,2.5", "02/01/1981,3")
                  OpenProject(form, ipj)
                  form.param_section.PerformClick()
                  form.par1.Checked = True
