@@ -194,8 +194,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim low As Double = axis.Minimum
             Dim high As Double = axis.Maximum
             Dim values = Series.SelectMany(Function(s) s.Points).Select(pick).ToList()
-            If Double.IsNaN(low) Then low = If(values.Count > 0, values.Min(), 0)
-            If Double.IsNaN(high) Then high = If(values.Count > 0, values.Max(), 1)
+            ' A range taken from the points gets a twentieth of room, so lines along its ends show.
+            Dim room As Double = If(values.Count > 0, (values.Max() - values.Min()) / 20, 0)
+            If Double.IsNaN(low) Then low = If(values.Count > 0, values.Min() - room, 0)
+            If Double.IsNaN(high) Then high = If(values.Count > 0, values.Max() + room, 1)
             If high <= low Then
                 low -= 1
                 high += 1
