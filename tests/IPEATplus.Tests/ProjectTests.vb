@@ -176,6 +176,9 @@ Public Class SetNewTxtInOutTests
                  Dim dialog As set_new_txt = My.MyProject.Forms.set_new_txt
                  Assert.True(dialog.Visible)
                  Assert.Equal(IO.Path.GetDirectoryName(ipj), dialog.path_.Text)
+                 For Each button As Button In {dialog.browse, dialog.save_button}
+                     Assert.True(dialog.ClientRectangle.Contains(button.Bounds), button.Name & " lies outside the dialog")
+                 Next
                  Dim other As String = NewFolder()
                  Using Answer(ChooseFolder(dialog.Folder_Selection, other))
                      dialog.browse.PerformClick()
