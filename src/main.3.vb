@@ -49,9 +49,9 @@ Partial Public Class main
             My.Computer.FileSystem.WriteAllText(file_name, text_to_write, False)
 
         Catch ex As Exception
-            ' Every failure, not only a file in use, shows this one message and stops here. The
-            ' caller is not told that nothing was written.
-            MsgBox("The file " & Path.GetFileName(file_name) & " is in use", MsgBoxStyle.Critical, "File not saved")
+            ' The message names the failure and stops here. The caller is not told that nothing
+            ' was written.
+            MsgBox("The file " & Path.GetFileName(file_name) & " could not be saved" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "File not saved")
         End Try
 
     End Sub

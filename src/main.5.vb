@@ -45,42 +45,34 @@ Partial Public Class main
                 ' Display or record the data for that one
                 If nb_obs_7_found = 1 Then
 
-                    ' save_obs_data is shared by all nine rows. A failed parse sets it False, so
-                    ' every later row in this same call takes the load branch and is refilled from
-                    ' all_observations. The warning therefore appears at most once per call.
-                    ' Callers can read it afterwards: False after a save means a row failed.
+                    ' save_obs_data is shared by all nine rows and a failed parse leaves it set, so
+                    ' later rows are still saved. Each row that fails shows the warning.
                     If save_obs_data = True Then
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_1.SelectedIndex
-
-                        ' converted is only used as a parse check. The stored number comes from
-                        ' Val.
+                        ' The stored number is the one TryParse read.
                         Dim converted As Double
-                        ' TryParse follows the current culture, while Val reads only a period as
-                        ' the decimal point and stops at the first character it cannot use. With a
-                        ' comma-decimal culture, "12,7" passes this check, yet Val returns 12. Int
-                        ' then rounds toward negative infinity, so "12.7" stores 12 and "-3.5"
-                        ' stores -4. Exponent forms also pass: "1e3" stores 1000. An empty box
-                        ' fails the check.
+                        ' TryParse follows the current culture, so "1,234" stores 1234 where the
+                        ' comma groups thousands. Int rounds toward negative infinity, so "12.7"
+                        ' stores 12 and "-3.5" stores -4. Exponent forms also pass: "1e3" stores
+                        ' 1000. An empty box fails the check.
                         If Double.TryParse(object_number_1.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_1.Text))
+                            all_observations(i).model_component = object_type_1.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_1.Text
+                            ' SelectedIndex is -1 when no item is chosen, and that -1 is stored as
+                            ' is, here and for model_component above.
+                            all_observations(i).observation_type = observation_type_1.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
-                            ' On failure the observation keeps its previous number, but its file
-                            ' and observation type below are still overwritten from this row.
+                            ' On failure the observation keeps its previous number, object type,
+                            ' file and observation type.
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_1.Text
-                        ' SelectedIndex is -1 when no item is chosen, and that -1 is stored as is,
-                        ' here and for model_component above.
-                        all_observations(i).observation_type = observation_type_1.SelectedIndex
 
                     Else
 
@@ -130,22 +122,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_2.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_2.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_2.Text))
+                            all_observations(i).model_component = object_type_2.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_2.Text
+                            all_observations(i).observation_type = observation_type_2.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_2.Text
-                        all_observations(i).observation_type = observation_type_2.SelectedIndex
 
                     Else
 
@@ -185,22 +174,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_3.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_3.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_3.Text))
+                            all_observations(i).model_component = object_type_3.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_3.Text
+                            all_observations(i).observation_type = observation_type_3.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_3.Text
-                        all_observations(i).observation_type = observation_type_3.SelectedIndex
 
                     Else
 
@@ -240,22 +226,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_4.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_4.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_4.Text))
+                            all_observations(i).model_component = object_type_4.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_4.Text
+                            all_observations(i).observation_type = observation_type_4.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_4.Text
-                        all_observations(i).observation_type = observation_type_4.SelectedIndex
 
                     Else
 
@@ -295,22 +278,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_5.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_5.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_5.Text))
+                            all_observations(i).model_component = object_type_5.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_5.Text
+                            all_observations(i).observation_type = observation_type_5.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_5.Text
-                        all_observations(i).observation_type = observation_type_5.SelectedIndex
 
                     Else
 
@@ -350,22 +330,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_6.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_6.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_6.Text))
+                            all_observations(i).model_component = object_type_6.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_6.Text
+                            all_observations(i).observation_type = observation_type_6.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_6.Text
-                        all_observations(i).observation_type = observation_type_6.SelectedIndex
 
                     Else
 
@@ -405,22 +382,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_7.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_7.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_7.Text))
+                            all_observations(i).model_component = object_type_7.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_7.Text
+                            all_observations(i).observation_type = observation_type_7.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_7.Text
-                        all_observations(i).observation_type = observation_type_7.SelectedIndex
 
                     Else
 
@@ -460,22 +434,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_8.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_8.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_8.Text))
+                            all_observations(i).model_component = object_type_8.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_8.Text
+                            all_observations(i).observation_type = observation_type_8.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_8.Text
-                        all_observations(i).observation_type = observation_type_8.SelectedIndex
 
                     Else
 
@@ -515,22 +486,19 @@ Partial Public Class main
 
                         ' We can use the data currently in the controls to save to all_observations(i)
 
-                        all_observations(i).model_component = object_type_9.SelectedIndex
-
                         Dim converted As Double
                         If Double.TryParse(object_number_9.Text, converted) Then
                             ' Parse succeeded, and the number in the string has been
                             ' stored as a double in variable converted.
-                            all_observations(i).number = Int(Val(object_number_9.Text))
+                            all_observations(i).model_component = object_type_9.SelectedIndex
+                            all_observations(i).number = Int(converted)
+                            all_observations(i).file = observation_file_9.Text
+                            all_observations(i).observation_type = observation_type_9.SelectedIndex
                         Else
                             ' Parse failed.  Could not store the string value as a double.
-                            save_obs_data = False
                             MsgBox("One or more of the values" & vbCrLf & _
                                        "entered are not valid", MsgBoxStyle.Exclamation)
                         End If
-
-                        all_observations(i).file = observation_file_9.Text
-                        all_observations(i).observation_type = observation_type_9.SelectedIndex
 
                     Else
 

@@ -402,12 +402,14 @@ Partial Public Class main
                         Dim m_file() As String = IO.File.ReadAllLines(all_observations(obs_number).file)
 
                         For Each line_row In m_file
-                            status_message.Text = "Formating Observations       | Date                     Observation                      " + comp_type + " " + all_observations(obs_number).number.ToString + ControlChars.NewLine + "                                                                  " + line_row.Split(",")(0) + "    " + line_row.Split(",")(1)
-                            ' DoEvents repaints the status text for each line. It also lets other
-                            ' queued form events run before the next line is handled.
-                            Application.DoEvents()
-
+                            ' A line without a comma, such as a blank line, throws in the status
+                            ' text below and is skipped by the empty Catch, like a header row.
                             Try
+                                status_message.Text = "Formating Observations       | Date                     Observation                      " + comp_type + " " + all_observations(obs_number).number.ToString + ControlChars.NewLine + "                                                                  " + line_row.Split(",")(0) + "    " + line_row.Split(",")(1)
+                                ' DoEvents repaints the status text for each line. It also lets other
+                                ' queued form events run before the next line is handled.
+                                Application.DoEvents()
+
                                 Dim entry_day As DateTime
 
                                 ' Day comes before month in all three formats, and parsing uses
@@ -469,9 +471,9 @@ Partial Public Class main
 
     Private Sub obs_browse_1_Click(sender As Object, e As EventArgs) Handles obs_browse_1.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
 
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             ' Only the text box changes here; no file is read.
             observation_file_1.Text = chose_file.FileName.ToString
 
@@ -480,8 +482,8 @@ Partial Public Class main
 
     Private Sub obs_browse_2_Click(sender As Object, e As EventArgs) Handles obs_browse_2.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_2.Text = chose_file.FileName.ToString
 
         End If
@@ -489,8 +491,8 @@ Partial Public Class main
 
     Private Sub obs_browse_3_Click(sender As Object, e As EventArgs) Handles obs_browse_3.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_3.Text = chose_file.FileName.ToString
 
         End If
@@ -498,8 +500,8 @@ Partial Public Class main
 
     Private Sub obs_browse_4_Click(sender As Object, e As EventArgs) Handles obs_browse_4.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_4.Text = chose_file.FileName.ToString
 
         End If
@@ -507,8 +509,8 @@ Partial Public Class main
 
     Private Sub obs_browse_5_Click(sender As Object, e As EventArgs) Handles obs_browse_5.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_5.Text = chose_file.FileName.ToString
 
         End If
@@ -516,8 +518,8 @@ Partial Public Class main
 
     Private Sub obs_browse_6_Click(sender As Object, e As EventArgs) Handles obs_browse_6.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_6.Text = chose_file.FileName.ToString
 
         End If
@@ -525,8 +527,8 @@ Partial Public Class main
 
     Private Sub obs_browse_7_Click(sender As Object, e As EventArgs) Handles obs_browse_7.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_7.Text = chose_file.FileName.ToString
 
         End If
@@ -534,8 +536,8 @@ Partial Public Class main
 
     Private Sub obs_browse_8_Click(sender As Object, e As EventArgs) Handles obs_browse_8.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_8.Text = chose_file.FileName.ToString
 
         End If
@@ -543,8 +545,8 @@ Partial Public Class main
 
     Private Sub obs_browse_9_Click(sender As Object, e As EventArgs) Handles obs_browse_9.Click
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
+        chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            chose_file.Title = "Chose Observations File"
             observation_file_9.Text = chose_file.FileName.ToString
 
         End If

@@ -255,10 +255,11 @@ Partial Public Class main
             If all_parameters(p).change_type = 0 Then chg = 2
 
             If all_parameters(p).activated = True Then act = 1
-            ' A 0 to 0 range means no bounds were set, so both written bounds take abs_min.
+            ' A 0 to 0 range means no bounds were set, so the written bounds take abs_min and
+            ' abs_max.
             If all_parameters(p).min = 0 And all_parameters(p).max = 0 Then
                 act_min = all_parameters(p).abs_min
-                act_max = all_parameters(p).abs_min
+                act_max = all_parameters(p).abs_max
             Else
                 act_min = all_parameters(p).min
                 act_max = all_parameters(p).max
@@ -266,8 +267,9 @@ Partial Public Class main
             para_txt &= all_parameters(p).name.padright(16) & all_parameters(p).obj_type.padright(3) & act_min.ToString.PadLeft(11) & act_max.ToString.PadLeft(10) & all_parameters(p).units.PadLeft(24) & all_parameters(p).initial_par_val.PadLeft(14) & chg.ToString.PadLeft(16) & act.ToString.PadLeft(26) & vbNewLine
         Next
 
-        ' Only one fixed cn2 row, a 50 percent change, is written under the header.
-        chg_txt = "calibration.cal for IPEAT+" & vbNewLine & " " & (num_act_params - 0).ToString & vbNewLine & _
+        ' Only one fixed cn2 row, a 50 percent change, is written under the header, which counts
+        ' that one row.
+        chg_txt = "calibration.cal for IPEAT+" & vbNewLine & " 1" & vbNewLine & _
             "NAME           CHG_TYP                  VAL   CONDS  LYR1   LYR2  YEAR1  YEAR2   DAY1   DAY2  OBJ_TOT" & vbNewLine & _
             "cn2       pctchg       50.0000        0.        0.        0.        0.        0.        0.        0.        0." & vbNewLine
 

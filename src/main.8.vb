@@ -25,9 +25,12 @@ Partial Public Class main
         Catch ex As Exception
 
         End Try
+        ' The earlier process object, with its handle and redirected streams, is released before a
+        ' new one takes its place.
+        If cmd IsNot Nothing Then cmd.Dispose()
         status_message.Text = ""
         psi = New System.Diagnostics.ProcessStartInfo(My.Settings.engine_path)
-        Encoding.GetEncoding(CultureInfo.CurrentUICulture.TextInfo.OEMCodePage)
+        output_encoding = Encoding.GetEncoding(CultureInfo.CurrentUICulture.TextInfo.OEMCodePage)
         'Redirect the output to a stream
         With psi
             ' Output can only be redirected with UseShellExecute off.
@@ -53,42 +56,6 @@ Partial Public Class main
             cmd.Start()
         Catch ex As Exception
             ' Any failure to start is reported as a missing executable.
-            MsgBox("Could not find executable" & vbNewLine & "IPEAT_plus_cal.exe", MsgBoxStyle.Critical, "Cannot start Calibration")
-            Exit Sub
-        End Try
-
-
-        System.Threading.Thread.Sleep(1000)
-        Try
-            cmd.Kill()
-        Catch ex As Exception
-
-        End Try
-        status_message.Text = ""
-        psi = New System.Diagnostics.ProcessStartInfo(My.Settings.engine_path)
-        Encoding.GetEncoding(CultureInfo.CurrentUICulture.TextInfo.OEMCodePage)
-        'Redirect the output to a stream
-        With psi
-            .UseShellExecute = False
-            .RedirectStandardError = True
-            .RedirectStandardOutput = True
-            .RedirectStandardInput = True
-            .CreateNoWindow = True
-            .StandardOutputEncoding = output_encoding
-            .StandardErrorEncoding = output_encoding
-        End With
-
-        'create new instance of the process
-        cmd = New System.Diagnostics.Process() With {.StartInfo = psi, .EnableRaisingEvents = True}
-
-        'ceate handlers
-        AddHandler cmd.ErrorDataReceived, AddressOf Async_Data_Received
-        AddHandler cmd.OutputDataReceived, AddressOf Async_Data_Received
-        'Start the process
-        Try
-            start_graphical_updates()
-            cmd.Start()
-        Catch ex As Exception
             MsgBox("Could not find executable" & vbNewLine & "IPEAT_plus_cal.exe", MsgBoxStyle.Critical, "Cannot start Calibration")
             Exit Sub
         End Try
@@ -219,12 +186,14 @@ Partial Public Class main
             ' These checks go in descending order, so the smallest bound that still holds sets the
             ' maximum. The minimum and interval are then replaced below, leaving a 100-run window
             ' ending at that bound. For 350 runs the axis spans 250 to 400. Above 5000 runs the
-            ' maximum keeps its previous value.
+            ' maximum is the number of runs.
             If num_of_calibrations > 100 Then
                 If num_of_calibrations <= 5000 Then
                     graphical_updates_chart.ChartAreas("ChartArea1").AxisX.Maximum = 5000
                     graphical_updates_chart.ChartAreas("ChartArea1").AxisX.Minimum = 1000
                     graphical_updates_chart.ChartAreas("ChartArea1").AxisX.Interval = 20
+                Else
+                    graphical_updates_chart.ChartAreas("ChartArea1").AxisX.Maximum = num_of_calibrations
                 End If
 
                 If num_of_calibrations <= 1000 Then

@@ -226,6 +226,9 @@ Public Class more_parameters_form
             main.all_parameters(i).activated = False
 
         Next
+        ' The selected parameter is no longer active, so the button adds it again.
+        current_activated = False
+        add_param.Text = "Add Parameter"
         ' Saves first, then rebuilds the table, then refreshes the main window with True.
         main.save_par.PerformClick()
         load_data_routine()

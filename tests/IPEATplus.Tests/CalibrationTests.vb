@@ -10,22 +10,25 @@ Public Class ObservationTests
                  form.obs_add_remove_1.PerformClick()
                  form.obs_add_remove_1.PerformClick()
                  Assert.True(form.observation_file_3.Visible)
-                 form.object_number_1.Text = "4"
-                 form.observation_file_1.Text = NewCsv("date,flow", "01/01/1981,2.5", "02/01/1981,3")
+                 form.object_number_1.Text = "1,004"
+                 form.observation_file_1.Text = NewCsv("date,flow", "01/01/1981,2.5", "", "02/01/1981,3")
                  form.object_type_2.SelectedIndex = 2
                  form.object_number_2.Text = "9"
                  form.observation_type_2.SelectedIndex = 1
                  form.observation_file_2.Text = NewCsv("05/03/1982,7")
                  form.obs_add_remove_3.PerformClick()
                  Assert.False(form.observation_file_3.Visible)
-                 Assert.Equal({"4", "HRU", "9"}, {form.object_number_1.Text, form.object_type_2.Text, form.object_number_2.Text})
+                 Assert.Equal({"1004", "HRU", "9"}, {form.object_number_1.Text, form.object_type_2.Text, form.object_number_2.Text})
 
-                 form.save_obs.PerformClick()
+                 Using log = Answer()
+                     form.save_obs.PerformClick()
+                     Assert.Empty(log.Seen)
+                 End Using
                  Dim first As Dictionary(Of String, Double) = Field(form, "obs_1").flow_ts
                  Dim second As Dictionary(Of String, Double) = Field(form, "obs_2").flow_ts
                  Assert.Equal({2.5, 3.0}, first.Values)
                  Assert.Equal(7.0, second(New DateTime(1982, 3, 5).ToString()))
-                 Assert.Equal({"4", "9"}, XDocument.Load(ipj).Descendants("object_number").Select(Function(n) n.Value))
+                 Assert.Equal({"1004", "9"}, XDocument.Load(ipj).Descendants("object_number").Select(Function(n) n.Value))
              End Sub)
     End Sub
 
@@ -52,11 +55,14 @@ Public Class ObservationTests
                      form.save_obs.PerformClick()
                      form.observation_file_1.Text = "/no/such/file.csv"
                      form.save_obs.PerformClick()
+                     form.obs_add_remove_1.PerformClick()
+                     form.object_number_2.Text = "9"
                      form.observation_file_1.Text = NewCsv("01/01/1981,2")
                      form.object_number_1.Text = "x1"
                      form.save_obs.PerformClick()
                      Assert.Equal({"Missing Observation File|Please select observations file" & vbCrLf & "for Reach 1"}, log.Seen.Take(2).Distinct())
                      Assert.EndsWith("|One or more of the values" & vbCrLf & "entered are not valid", log.Seen(2))
+                     Assert.Equal({"1", "9"}, {form.object_number_1.Text, form.object_number_2.Text})
                  End Using
              End Sub)
     End Sub
@@ -110,7 +116,8 @@ Public Class FinishSetupTests
         OnUI(Sub()
                  Dim form As main = OpenMain()
                  Dim csv As String = NewCsv("date,flow", "01/01/1981,2.5", "01/01/1980,9")
-                 Dim ipj As String = NewProjectFile("demo", "<selected_parameters><parameter name=""cn2""><chgtyp>0</chgtyp><min>-20</min><max>20</max></parameter></selected_parameters>" &
+                 Dim ipj As String = NewProjectFile("demo", "<selected_parameters><parameter name=""cn2""><chgtyp>0</chgtyp><min>-20</min><max>20</max></parameter>" &
+                     "<parameter name=""esco""><chgtyp>1</chgtyp><min>0.1</min><max>0.9</max></parameter></selected_parameters>" &
                      "<selected_observations><observation_instance><model_object>0</model_object><object_number>3</object_number><obs_file>" & csv &
                      "</obs_file><obs_variable>1</obs_variable></observation_instance></selected_observations>")
                  Dim folder As String = IO.Path.GetDirectoryName(ipj)
@@ -119,7 +126,7 @@ Public Class FinishSetupTests
                  form.write_files_button.PerformClick()
                  Dim read = Function(name As String) IO.File.ReadAllLines(IO.Path.Combine(folder, name))
 
-                 Assert.Equal({"   1", "cn2            pctchg     -20     20"}, read("parameters.cal").Skip(1).Where(Function(l) l.Trim() <> "" And Not l.StartsWith("NAME")))
+                 Assert.Equal({"   2", "cn2            pctchg     -20     20", "esco           abschg     0.1    0.9"}, read("parameters.cal").Skip(1).Where(Function(l) l.Trim() <> "" And Not l.StartsWith("NAME")))
                  Assert.Contains("1979         0      1985", String.Join(" ", read("time.sim")))
                  Dim control As String() = read("IPEAT_Control.set")
                  Assert.Equal({"0.2", "100"}, {control(1).Split(" "c)(0), control(2).Split(" "c)(0)})
@@ -128,10 +135,11 @@ Public Class FinishSetupTests
                  Assert.Equal(1 + 365 + 365 + 366 + 365 + 365, observed.Length)
                  Assert.StartsWith("1981" & vbTab & " 1" & vbTab & " 1" & vbTab & "   2.5", observed(1))
                  Assert.StartsWith("1985" & vbTab & "12" & vbTab & "31" & vbTab & "   -99", observed.Last())
-                 Assert.True(IO.File.Exists(IO.Path.Combine(folder, "calibration.cal")))
+                 Dim cal As String() = read("calibration.cal")
+                 Assert.Equal(CInt(cal(1)), cal.Length - 3)
                  Dim para As String() = read("IPEAT_Para.set")
                  Assert.Equal(CInt(para(1)), para.Length - 4)
-                 Assert.Equal({"cn2"}, para.Skip(4).Where(Function(l) l.EndsWith(" 1")).Select(Function(l) l.Split(" "c)(0)))
+                 Assert.Equal({"cn2", "esco"}, para.Skip(4).Where(Function(l) l.EndsWith(" 1")).Select(Function(l) l.Split(" "c)(0)))
                  Assert.Contains("calibration.cal", read("file.cio").Single(Function(l) l.StartsWith("chg")))
                  Assert.Equal("channel_sd y y y y", String.Join(" ", read("print.prt").Single(Function(l) l.StartsWith("channel_sd")).Split({" "c}, StringSplitOptions.RemoveEmptyEntries)))
                  Assert.Equal("Setup Done", form.write_files_button.Text)
