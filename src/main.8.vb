@@ -25,9 +25,6 @@ Partial Public Class main
         Catch ex As Exception
 
         End Try
-        ' The earlier process object, with its handle and redirected streams, is released before a
-        ' new one takes its place.
-        If cmd IsNot Nothing Then cmd.Dispose()
         status_message.Text = ""
         psi = New System.Diagnostics.ProcessStartInfo(My.Settings.engine_path)
         output_encoding = Encoding.GetEncoding(CultureInfo.CurrentUICulture.TextInfo.OEMCodePage)
