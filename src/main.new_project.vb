@@ -40,11 +40,11 @@ Partial Public Class main
         Me.Text = My.Settings.title_bar_text
         heading_title.Text = ""
 
-        Dim par_list_loc, par_rng_loc, canvas_loc, lp_loc, hp_loc, op_loc, stp_loc, p_min, p_drop As System.Drawing.Point
-        p_min.X = 756
-        p_min.Y = 430
-        p_drop.X = 678
-        p_drop.Y = 430
+        Dim par_list_loc, par_rng_loc, canvas_loc, lp_loc, chart_loc, op_loc, stp_loc, next_button_loc, save_button_loc As System.Drawing.Point
+        next_button_loc.X = 756
+        next_button_loc.Y = 430
+        save_button_loc.X = 678
+        save_button_loc.Y = 430
 
         canvas_loc.X = 1256
         canvas_loc.Y = 456
@@ -52,19 +52,19 @@ Partial Public Class main
         par_list_loc.X = 244
         par_list_loc.Y = 60
 
-        hp_loc.X = 239
-        hp_loc.Y = 49
+        chart_loc.X = 239
+        chart_loc.Y = 49
 
         par_rng_loc.X = 485
         par_rng_loc.Y = 60
 
         ' next_button sits at 756,430 and the save/write buttons all share 678,430, 78 px to its
         ' left. The shared buttons overlap, so only one of them may be visible at a time.
-        next_button.Location = p_min
-        save_par.Location = p_drop
-        write_files_button.Location = p_drop
-        save_obs.Location = p_drop
-        save_cal_settings.Location = p_drop
+        next_button.Location = next_button_loc
+        save_par.Location = save_button_loc
+        write_files_button.Location = save_button_loc
+        save_obs.Location = save_button_loc
+        save_cal_settings.Location = save_button_loc
 
 
         ' obs_group and cal_settings_group share par_list's position at 244,60. These groups
@@ -77,7 +77,7 @@ Partial Public Class main
         cal_settings_group.Location = par_list_loc
 
         ' The chart is placed at 239,49, 5 px left of and 11 px above the par_list position.
-        graphical_updates_chart.Location = hp_loc
+        graphical_updates_chart.Location = chart_loc
 
         '===
         txt_label.Visible = False
@@ -632,7 +632,7 @@ Partial Public Class main
     ''' <summary>
     ''' Shows the settings form modelessly, so this window stays usable while it is open.
     ''' </summary>
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles settings_window.Click
+    Private Sub Settings_window_Click(sender As Object, e As EventArgs) Handles settings_window.Click
         settings.Show()
 
     End Sub

@@ -19,7 +19,7 @@ Partial Public Class main
     Public Sub update_GUI_obs()
         ' Reset to zero before each row's scan. It counts the activated entries seen so far for
         ' whichever row is being handled.
-        Dim nb_obs_7_found As Integer
+        Dim nb_obs_found As Integer
 
         ' should_have_observations sets these flags, and each one is cleared here before its scan,
         ' so a flag is acted on only once. Call should_have_observations again before the next
@@ -31,7 +31,7 @@ Partial Public Class main
             line_1_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
@@ -39,11 +39,11 @@ Partial Public Class main
                 ' Only activated entries advance the count, so deactivated ones in between never
                 ' take a row.
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 1 Then
+                If nb_obs_found = 1 Then
 
                     ' save_obs_data is shared by all nine rows and a failed parse leaves it set, so
                     ' later rows are still saved. Each row that fails shows the warning.
@@ -106,17 +106,17 @@ Partial Public Class main
             line_2_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 2 Then
+                If nb_obs_found = 2 Then
 
                     If save_obs_data = True Then
 
@@ -158,17 +158,17 @@ Partial Public Class main
             line_3_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 3 Then
+                If nb_obs_found = 3 Then
 
                     If save_obs_data = True Then
 
@@ -210,17 +210,17 @@ Partial Public Class main
             line_4_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 4 Then
+                If nb_obs_found = 4 Then
 
                     If save_obs_data = True Then
 
@@ -262,17 +262,17 @@ Partial Public Class main
             line_5_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 5 Then
+                If nb_obs_found = 5 Then
 
                     If save_obs_data = True Then
 
@@ -314,17 +314,17 @@ Partial Public Class main
             line_6_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 6 Then
+                If nb_obs_found = 6 Then
 
                     If save_obs_data = True Then
 
@@ -366,17 +366,17 @@ Partial Public Class main
             line_7_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 7 Then
+                If nb_obs_found = 7 Then
 
                     If save_obs_data = True Then
 
@@ -418,17 +418,17 @@ Partial Public Class main
             line_8_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 8 Then
+                If nb_obs_found = 8 Then
 
                     If save_obs_data = True Then
 
@@ -470,17 +470,17 @@ Partial Public Class main
             line_9_should_have_obs = False
 
             ' We won't have found an observations yet
-            nb_obs_7_found = 0
+            nb_obs_found = 0
 
             ' Spin through all of observations until we find/don't find one we should have
             For i = 0 To all_observations.Count - 1
 
                 If all_observations(i).activated = True Then
-                    nb_obs_7_found += 1
+                    nb_obs_found += 1
                 End If
 
                 ' Display or record the data for that one
-                If nb_obs_7_found = 9 Then
+                If nb_obs_found = 9 Then
 
                     If save_obs_data = True Then
 

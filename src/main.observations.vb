@@ -399,9 +399,9 @@ Partial Public Class main
                         ' The whole file is read at once. A read failure lands in the outer Catch,
                         ' which ends the routine without saving, while entries loaded from earlier
                         ' files stay in their flow_ts.
-                        Dim m_file() As String = IO.File.ReadAllLines(all_observations(obs_number).file)
+                        Dim file_lines() As String = IO.File.ReadAllLines(all_observations(obs_number).file)
 
-                        For Each line_row In m_file
+                        For Each line_row In file_lines
                             ' A line without a comma, such as a blank line, throws in the status
                             ' text below and is skipped by the empty Catch, like a header row.
                             Try
@@ -464,7 +464,7 @@ Partial Public Class main
 
 
         ' Reached only when every activated file was found and read.
-        Call save_project_changes(path__)
+        Call save_project_changes(project_file_path)
 
 
     End Sub
@@ -692,7 +692,7 @@ Partial Public Class main
                 Call show_message("The first " + year_warmup.ToString + " year will be used for model warmup" + vbCrLf + "Only years from " + actual_sim_range + " will be compared to observations", 3)
             End If
         End If
-        Call save_project_changes(path__)
+        Call save_project_changes(project_file_path)
 
     End Sub
 
@@ -712,15 +712,15 @@ Partial Public Class main
 
     ''' <summary>
     ''' Maps change_type 0 and 1 to the codes "pctchg" and "abschg"; any other value gives an empty
-    ''' string. param__ is late-bound and must have a change_type member.
+    ''' string. param is late-bound and must have a change_type member.
     ''' </summary>
-    Function get_change_type(ByVal param__)
+    Function get_change_type(ByVal param)
 
         Dim operation_type As String = ""
 
-        If param__.change_type = 0 Then
+        If param.change_type = 0 Then
             operation_type = "pctchg"
-        ElseIf param__.change_type = 1 Then
+        ElseIf param.change_type = 1 Then
             operation_type = "abschg"
         End If
 
@@ -746,42 +746,42 @@ Partial Public Class main
     ''' Uses the same 0, 1 and 2 codes as model_component in save_obs_routine, with "LSU" here where
     ''' that routine's message spells the unit out. Any other value gives an empty string.
     ''' </summary>
-    Function get_observation_type(ByVal type_value As Integer)
-        Dim type_ As String = ""
+    Function get_object_type(ByVal type_value As Integer)
+        Dim type_name As String = ""
 
         If type_value = 0 Then
-            type_ = "Reach"
+            type_name = "Reach"
         ElseIf type_value = 1 Then
-            type_ = "LSU"
+            type_name = "LSU"
 
         ElseIf type_value = 2 Then
-            type_ = "HRU"
+            type_name = "HRU"
         End If
 
-        Return (type_)
+        Return (type_name)
 
     End Function
 
     ''' <summary>
     ''' Codes 0 to 3 map to these names; any other value gives an empty string.
     ''' </summary>
-    Function get_object_type(ByVal type_value_ As Integer)
+    Function get_observation_type(ByVal type_value As Integer)
 
-        Dim type_ As String = ""
+        Dim type_name As String = ""
 
 
-        If type_value_ = 0 Then
-            type_ = "flow"
-        ElseIf type_value_ = 1 Then
-            type_ = "ET"
+        If type_value = 0 Then
+            type_name = "flow"
+        ElseIf type_value = 1 Then
+            type_name = "ET"
 
-        ElseIf type_value_ = 2 Then
-            type_ = "crop_yield"
-        ElseIf type_value_ = 3 Then
-            type_ = "NO3"
+        ElseIf type_value = 2 Then
+            type_name = "crop_yield"
+        ElseIf type_value = 3 Then
+            type_name = "NO3"
         End If
 
-        Return (type_)
+        Return (type_name)
 
     End Function
 

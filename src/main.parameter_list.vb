@@ -120,7 +120,7 @@ Partial Public Class main
         label_par_13.Text = ""
     End Sub
     ''' <summary>
-    ''' Only runs when activ is True. A checkbox toggled while activate_de is False leaves the
+    ''' Only runs when activ is True. A checkbox toggled while activate_deactivate is False leaves the
     ''' parameter's activated flag unchanged. Numbers outside 1 to 11 match no Case and do nothing.
     ''' </summary>
     Sub change_check_state_par(ByVal par_check As Integer, ByVal activ As Boolean)
@@ -210,47 +210,47 @@ Partial Public Class main
         End If
     End Sub
     Private Sub par1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par1.CheckedChanged
-        change_check_state_par(1, activate_de)
+        change_check_state_par(1, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par2.CheckedChanged
-        change_check_state_par(2, activate_de)
+        change_check_state_par(2, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par3.CheckedChanged
-        change_check_state_par(3, activate_de)
+        change_check_state_par(3, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par4_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par4.CheckedChanged
-        change_check_state_par(4, activate_de)
+        change_check_state_par(4, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par5_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par5.CheckedChanged
-        change_check_state_par(5, activate_de)
+        change_check_state_par(5, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par6_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par6.CheckedChanged
-        change_check_state_par(6, activate_de)
+        change_check_state_par(6, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par7_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par7.CheckedChanged
-        change_check_state_par(7, activate_de)
+        change_check_state_par(7, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par8_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par8.CheckedChanged
-        change_check_state_par(8, activate_de)
+        change_check_state_par(8, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par9_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par9.CheckedChanged
-        change_check_state_par(9, activate_de)
+        change_check_state_par(9, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par10_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par10.CheckedChanged
-        change_check_state_par(10, activate_de)
+        change_check_state_par(10, activate_deactivate)
         update_GUI_pars()
     End Sub
     Private Sub par11_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles par11.CheckedChanged
-        change_check_state_par(11, activate_de)
+        change_check_state_par(11, activate_deactivate)
         update_GUI_pars()
     End Sub
     ''' <summary>
@@ -299,14 +299,14 @@ Partial Public Class main
     ''' only here and not on every checkbox change. The project is saved whether or not the
     ''' parameter list is visible.
     ''' </summary>
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles save_par.Click
+    Private Sub save_par_Click(sender As System.Object, e As System.EventArgs) Handles save_par.Click
         If par_list.Visible Then
             show_message("Saved parameter settings...", 3)
             save_limits = True
             update_GUI_pars()
             save_limits = False
         End If
-        save_project_changes(path__)
+        save_project_changes(project_file_path)
     End Sub
     Private Sub next_button_Click(sender As System.Object, e As System.EventArgs) Handles next_button.Click
         status_message.Text = ""

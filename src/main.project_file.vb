@@ -20,8 +20,8 @@ Partial Public Class main
         write_files_button.Enabled = True
         ' A path that is empty or all spaces counts as no project file, and nothing is written.
         If pjpath.Replace(" ", "") <> "" Then
-            Using objxmlwritter As New XmlTextWriter(pjpath, System.Text.Encoding.UTF8)
-            With objxmlwritter
+            Using xml_writer As New XmlTextWriter(pjpath, System.Text.Encoding.UTF8)
+            With xml_writer
 
                 Dim i As Integer
                 .Formatting = Formatting.Indented
@@ -151,7 +151,7 @@ Partial Public Class main
             par10.Checked = False
             par11.Checked = False
 
-            Dim ff As String
+            Dim obj_function As String
             new_project_routine()
             ' txtinout_path holds the path of the project file being opened here, not the model
             ' input folder. That folder comes from TxtInOutDir inside the file.
@@ -178,7 +178,7 @@ Partial Public Class main
 
                 pj_name_var = open_file_prj_name
                 txtinout_var = open_file_txtinout_path
-                path__ = txtinout_path.Text
+                project_file_path = txtinout_path.Text
                 prj_name.Text = open_file_prj_name
                 My.Settings.txt_in_out_dir = open_file_txtinout_path
 
@@ -237,7 +237,7 @@ Partial Public Class main
                 ' makes Element return Nothing and the Value read fails.
                 For Each elem In doc.Descendants("calibration_settings")
 
-                    ff = elem.Element("objective_function").Value
+                    obj_function = elem.Element("objective_function").Value
 
                     total_sim_years.Text = elem.Element("total_years_sim").Value
                     starting_year.Text = elem.Element("starting_year").Value
@@ -252,31 +252,31 @@ Partial Public Class main
 
                 ' An unknown name, or no calibration_settings element, leaves the objective
                 ' checkboxes as they were.
-                If ff = "nse" Then
+                If obj_function = "nse" Then
                     nse_checkbox.Checked = True
                     r2_checkbox.Checked = False
                     rmse_checkbox.Checked = False
                     pbias_checkbox.Checked = False
                     mae_checkbox.Checked = False
-                ElseIf ff = "r2" Then
+                ElseIf obj_function = "r2" Then
                     nse_checkbox.Checked = False
                     r2_checkbox.Checked = True
                     rmse_checkbox.Checked = False
                     pbias_checkbox.Checked = False
                     mae_checkbox.Checked = False
-                ElseIf ff = "rmse" Then
+                ElseIf obj_function = "rmse" Then
                     nse_checkbox.Checked = False
                     r2_checkbox.Checked = False
                     rmse_checkbox.Checked = True
                     pbias_checkbox.Checked = False
                     mae_checkbox.Checked = False
-                ElseIf ff = "pbias" Then
+                ElseIf obj_function = "pbias" Then
                     nse_checkbox.Checked = False
                     r2_checkbox.Checked = False
                     rmse_checkbox.Checked = False
                     pbias_checkbox.Checked = True
                     mae_checkbox.Checked = False
-                ElseIf ff = "mae" Then
+                ElseIf obj_function = "mae" Then
                     nse_checkbox.Checked = False
                     r2_checkbox.Checked = False
                     rmse_checkbox.Checked = False
@@ -296,7 +296,7 @@ Partial Public Class main
 
                 My.Settings.txt_in_out_dir = txtinout_var
                 project_section.PerformClick()
-                add_recent_projects(open_file_prj_name, path__)
+                add_recent_projects(open_file_prj_name, project_file_path)
                 update_GUI_obs()
 
                 If My.Computer.FileSystem.FileExists(My.Settings.txt_in_out_dir & "\file.cio") Then

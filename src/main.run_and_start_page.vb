@@ -140,10 +140,10 @@ Partial Public Class main
 
             ' Sized n + 1 and filled from index 1, so counter never passes n. Index 0 holds only
             ' the starting 0.
-            Dim xcalculatei(num_of_calibrations) As Integer
-            Dim ycalculatei(num_of_calibrations) As Double
+            Dim run_numbers(num_of_calibrations) As Integer
+            Dim objective_values(num_of_calibrations) As Double
             Dim counter As Integer
-            xcalculatei(0) = 0
+            run_numbers(0) = 0
             counter = 1
             graphical_updates_chart.Series.Clear()
             If checked_obj_function = "nse" Then
@@ -267,13 +267,13 @@ Partial Public Class main
                 For i As Integer = 0 To 5
                     this_line = this_line.Replace("  ", " ")
                 Next
-                Dim number_of_runs As Double = Val(this_line.Split(" ")(1))
-                Dim r2_val As Double = Val(this_line.Split(" ")(2))
+                Dim run_number As Double = Val(this_line.Split(" ")(1))
+                Dim objective_value As Double = Val(this_line.Split(" ")(2))
                 ' The run number is parsed as Double but stored as Integer, so it is rounded.
-                xcalculatei(counter) = number_of_runs
-                ycalculatei(counter) = r2_val
+                run_numbers(counter) = run_number
+                objective_values(counter) = objective_value
 
-                graphical_updates_chart.Series("R2").Points.AddXY(xcalculatei(counter), ycalculatei(counter))
+                graphical_updates_chart.Series("R2").Points.AddXY(run_numbers(counter), objective_values(counter))
                 graphical_updates_chart.Update()
                 counter += 1
             Next
@@ -305,7 +305,7 @@ Partial Public Class main
     End Sub
 
 
-    Private Sub Label20_Click(sender As Object, e As EventArgs) Handles slogan_p2.Click
+    Private Sub Slogan_p2_Click(sender As Object, e As EventArgs) Handles slogan_p2.Click
 
     End Sub
 
@@ -388,7 +388,7 @@ Partial Public Class main
     End Sub
 
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles browse_button.Click
+    Private Sub Browse_button_Click(sender As Object, e As EventArgs) Handles browse_button.Click
         chose_file.Filter = "IPEAT Project (*.ipj)|*.ipj"
         chose_file.Title = "Open IPEAT+ Project"
         ' The same browse button serves both modes. When the project name box is visible this is a
@@ -585,13 +585,13 @@ Partial Public Class main
             save_file_dialog.RestoreDirectory = True
             save_file_dialog.FileName = pj_name_var
             If save_file_dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                path__ = save_file_dialog.FileName
+                project_file_path = save_file_dialog.FileName
                 save_file_dialog.OverwritePrompt = True
                 save_file_dialog.Title = "Save IPEAT+ Project"
                 save_file_dialog.AddExtension = True
 
                 'to save the changes save them to the file
-                save_project_changes(path__)
+                save_project_changes(project_file_path)
                 show_message("New project, " & pj_name_var & ", has been saved sucessfuly." & vbNewLine & "Click 'Next' to continue...", 5)
                 open_file_txtinout_path = txtinout_var
                 open_file_prj_name = prj_name.Text

@@ -324,12 +324,12 @@ Partial Public Class main
     Dim line_8_should_have_obs As Boolean = False
     Dim line_9_should_have_obs As Boolean = False
 
-    Public activate_de As Boolean = True
+    Public activate_deactivate As Boolean = True
     Dim refresh_trigger As Integer = 1000
     Dim refresher As Integer = 10
     Dim current_last_number As Integer = 10
 
-    Dim path__ As String = "" 'TxtInOut folder of SWAT project.
+    Dim project_file_path As String = "" 'Path of the project file (.ipj).
     Dim pj_name_var As String = "" 'Name of the currently selected project.
     Dim txtinout_var As String = "" 'Name of TxtInOut folder.
 

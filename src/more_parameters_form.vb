@@ -101,9 +101,9 @@ Public Class more_parameters_form
         End If
         Call load_data_routine()
 
-        ' activate_de stays False while the main window's checkboxes are cleared and rechecked. It
+        ' activate_deactivate stays False while the main window's checkboxes are cleared and rechecked. It
         ' must be True again before the save below.
-        main.activate_de = False
+        main.activate_deactivate = False
         main.uncheck_all_pars()
         For i = 0 To main.all_parameters.Count - 1
             If main.all_parameters(i).activated = True Then
@@ -149,7 +149,7 @@ Public Class more_parameters_form
         Next
         main.refresh_active(main.all_parameters, False)
         main.update_GUI_pars()
-        main.activate_de = True
+        main.activate_deactivate = True
         main.save_par.PerformClick()
 
 
@@ -203,14 +203,14 @@ Public Class more_parameters_form
     End Sub
 
     ''' <summary>
-    ''' param__ is untyped, so change_type is late-bound. Values other than 0 or 1 give an empty
+    ''' param is untyped, so change_type is late-bound. Values other than 0 or 1 give an empty
     ''' string.
     ''' </summary>
-    Private Function get_change_type_code(ByVal param__) As Object
+    Private Function get_change_type_code(ByVal param) As Object
         Dim result As String = ""
-        If param__.change_type = 0 Then
+        If param.change_type = 0 Then
             result = "Percent"
-        ElseIf param__.change_type = 1 Then
+        ElseIf param.change_type = 1 Then
             result = "Absolute"
         End If
         Return result
