@@ -1,7 +1,5 @@
 Imports Microsoft.VisualBasic
 Imports System
-Imports System.IO
-Imports System.Math
 
 
 Partial Public Class main

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Partial Public Class main
     Inherits System.Windows.Forms.Form
 
@@ -40,14 +37,11 @@ Partial Public Class main
         Me.Text = My.Settings.title_bar_text
         heading_title.Text = ""
 
-        Dim par_list_loc, par_rng_loc, canvas_loc, lp_loc, chart_loc, op_loc, stp_loc, next_button_loc, save_button_loc As System.Drawing.Point
+        Dim par_list_loc, par_rng_loc, chart_loc, next_button_loc, save_button_loc As System.Drawing.Point
         next_button_loc.X = 756
         next_button_loc.Y = 430
         save_button_loc.X = 678
         save_button_loc.Y = 430
-
-        canvas_loc.X = 1256
-        canvas_loc.Y = 456
 
         par_list_loc.X = 244
         par_list_loc.Y = 60

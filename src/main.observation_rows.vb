@@ -1,7 +1,3 @@
-Imports System.Data.OleDb
-Imports System.IO
-Imports System.Math
-
 Partial Public Class main
     Inherits System.Windows.Forms.Form
 

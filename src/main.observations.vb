@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Globalization
 
 
@@ -337,7 +336,7 @@ Partial Public Class main
 
     Private Sub save_obs_Click(sender As Object, e As EventArgs) Handles save_obs.Click
         Call save_obs_routine()
-        Call show_message("Saved observation settings...", 3)
+        Call show_message("Saved observation settings...", Screen_Message_Type.OK)
     End Sub
     ''' <summary>
     ''' Checks and then loads every activated observation file into flow_ts. The project is saved
@@ -475,7 +474,7 @@ Partial Public Class main
 
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Only the text box changes here; no file is read.
-            observation_file_1.Text = chose_file.FileName.ToString
+            observation_file_1.Text = chose_file.FileName
 
         End If
     End Sub
@@ -484,7 +483,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_2.Text = chose_file.FileName.ToString
+            observation_file_2.Text = chose_file.FileName
 
         End If
     End Sub
@@ -493,7 +492,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_3.Text = chose_file.FileName.ToString
+            observation_file_3.Text = chose_file.FileName
 
         End If
     End Sub
@@ -502,7 +501,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_4.Text = chose_file.FileName.ToString
+            observation_file_4.Text = chose_file.FileName
 
         End If
     End Sub
@@ -511,7 +510,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_5.Text = chose_file.FileName.ToString
+            observation_file_5.Text = chose_file.FileName
 
         End If
     End Sub
@@ -520,7 +519,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_6.Text = chose_file.FileName.ToString
+            observation_file_6.Text = chose_file.FileName
 
         End If
     End Sub
@@ -529,7 +528,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_7.Text = chose_file.FileName.ToString
+            observation_file_7.Text = chose_file.FileName
 
         End If
     End Sub
@@ -538,7 +537,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_8.Text = chose_file.FileName.ToString
+            observation_file_8.Text = chose_file.FileName
 
         End If
     End Sub
@@ -547,7 +546,7 @@ Partial Public Class main
         chose_file.Filter = "Comma Separated (*.csv)|*.csv"
         chose_file.Title = "Chose Observations File"
         If chose_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            observation_file_9.Text = chose_file.FileName.ToString
+            observation_file_9.Text = chose_file.FileName
 
         End If
     End Sub
@@ -671,7 +670,7 @@ Partial Public Class main
         ' below. Warm-up must be shorter than the total so at least one year is left to compare: a
         ' total of 10 with a warm-up of 10 is rejected, while a warm-up of 9 leaves one year.
         If Val(total_sim_years.Text) - Val(warmup_years.Text) < 1 Then
-            Call show_message("The lenth of warm up duration should be " + vbCrLf + "greater than total number of simulation years", 3)
+            Call show_message("The lenth of warm up duration should be " + vbCrLf + "greater than total number of simulation years", Screen_Message_Type.OK)
             Exit Sub
         End If
         If starting_year.Text = "" Or warmup_years.Text = "" Or total_sim_years.Text = "" Then
@@ -687,9 +686,9 @@ Partial Public Class main
 
             ' The plural wording is used only for more than one year.
             If year_warmup > 1 Then
-                Call show_message("The first " + year_warmup.ToString + " years will be used for model warmup" + vbCrLf + "Only years from " + actual_sim_range + " will be compared to observations", 3)
+                Call show_message("The first " + year_warmup.ToString + " years will be used for model warmup" + vbCrLf + "Only years from " + actual_sim_range + " will be compared to observations", Screen_Message_Type.OK)
             Else
-                Call show_message("The first " + year_warmup.ToString + " year will be used for model warmup" + vbCrLf + "Only years from " + actual_sim_range + " will be compared to observations", 3)
+                Call show_message("The first " + year_warmup.ToString + " year will be used for model warmup" + vbCrLf + "Only years from " + actual_sim_range + " will be compared to observations", Screen_Message_Type.OK)
             End If
         End If
         Call save_project_changes(project_file_path)

@@ -1,4 +1,3 @@
-Imports System.IO
 Partial Public Class main
     Inherits System.Windows.Forms.Form
 
@@ -98,7 +97,7 @@ Partial Public Class main
             label_par_12.Text = show_parameter.name
         ElseIf label_par_13.Text = "" Then
             label_par_13.Text = show_parameter.name
-            show_message("Click 'More Parameters' to list all selected parameters", 3)
+            show_message("Click 'More Parameters' to list all selected parameters", Screen_Message_Type.OK)
         End If
     End Sub
     ''' <summary>
@@ -301,7 +300,7 @@ Partial Public Class main
     ''' </summary>
     Private Sub save_par_Click(sender As System.Object, e As System.EventArgs) Handles save_par.Click
         If par_list.Visible Then
-            show_message("Saved parameter settings...", 3)
+            show_message("Saved parameter settings...", Screen_Message_Type.OK)
             save_limits = True
             update_GUI_pars()
             save_limits = False

@@ -1,7 +1,3 @@
-Imports System.Windows.Forms.DataVisualization
-Imports System.IO.Ports
-
-
 Partial Public Class main
     Inherits System.Windows.Forms.Form
 

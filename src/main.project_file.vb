@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Xml
 Partial Public Class main
     Inherits System.Windows.Forms.Form
@@ -135,195 +133,189 @@ Partial Public Class main
         End If
     End Sub
     Public Sub open_project_routine()
-        If True Then
+        ' check_active only ever ticks boxes, so they are cleared here first. Otherwise
+        ' parameters from a previously open project would stay ticked.
+        par1.Checked = False
+        par2.Checked = False
+        par3.Checked = False
+        par4.Checked = False
+        par5.Checked = False
+        par6.Checked = False
+        par7.Checked = False
+        par8.Checked = False
+        par9.Checked = False
+        par10.Checked = False
+        par11.Checked = False
 
-            ' check_active only ever ticks boxes, so they are cleared here first. Otherwise
-            ' parameters from a previously open project would stay ticked.
-            par1.Checked = False
-            par2.Checked = False
-            par3.Checked = False
-            par4.Checked = False
-            par5.Checked = False
-            par6.Checked = False
-            par7.Checked = False
-            par8.Checked = False
-            par9.Checked = False
-            par10.Checked = False
-            par11.Checked = False
-
-            Dim obj_function As String
-            new_project_routine()
-            ' txtinout_path holds the path of the project file being opened here, not the model
-            ' input folder. That folder comes from TxtInOutDir inside the file.
-            If My.Computer.FileSystem.FileExists(txtinout_path.Text) Then
+        Dim obj_function As String
+        new_project_routine()
+        ' txtinout_path holds the path of the project file being opened here, not the model
+        ' input folder. That folder comes from TxtInOutDir inside the file.
+        If My.Computer.FileSystem.FileExists(txtinout_path.Text) Then
 
 
 
-                Dim xml_settings As New XmlReaderSettings()
-                ' A DOCTYPE in the project file is skipped instead of making the load fail, and
-                ' with no resolver, no external resource is fetched while parsing.
-                xml_settings.DtdProcessing = DtdProcessing.Ignore
-                xml_settings.XmlResolver = Nothing
-                Dim doc As XDocument
-                Using xml_reader As XmlReader = XmlReader.Create(txtinout_path.Text, xml_settings)
-                    doc = XDocument.Load(xml_reader)
-                End Using
-                Dim elem As XElement
-                For Each elem In doc.Descendants("project_id")
-                    open_file_prj_name = elem.Element("PrjName").Value
-                    open_file_txtinout_path = elem.Element("TxtInOutDir").Value
-                    ' Only the first project_id element is used.
-                    Exit For
-                Next
+            Dim xml_settings As New XmlReaderSettings()
+            ' A DOCTYPE in the project file is skipped instead of making the load fail, and
+            ' with no resolver, no external resource is fetched while parsing.
+            xml_settings.DtdProcessing = DtdProcessing.Ignore
+            xml_settings.XmlResolver = Nothing
+            Dim doc As XDocument
+            Using xml_reader As XmlReader = XmlReader.Create(txtinout_path.Text, xml_settings)
+                doc = XDocument.Load(xml_reader)
+            End Using
+            Dim elem As XElement
+            For Each elem In doc.Descendants("project_id")
+                open_file_prj_name = elem.Element("PrjName").Value
+                open_file_txtinout_path = elem.Element("TxtInOutDir").Value
+                ' Only the first project_id element is used.
+                Exit For
+            Next
 
-                pj_name_var = open_file_prj_name
-                txtinout_var = open_file_txtinout_path
-                project_file_path = txtinout_path.Text
-                prj_name.Text = open_file_prj_name
-                My.Settings.txt_in_out_dir = open_file_txtinout_path
+            pj_name_var = open_file_prj_name
+            txtinout_var = open_file_txtinout_path
+            project_file_path = txtinout_path.Text
+            prj_name.Text = open_file_prj_name
+            My.Settings.txt_in_out_dir = open_file_txtinout_path
 
 
-                'parameters: only those in the file stay activated
+            'parameters: only those in the file stay activated
+            For i = 0 To all_parameters.Count - 1
+                all_parameters(i).activated = False
+            Next
+            For Each elem In doc.Descendants("parameter")
                 For i = 0 To all_parameters.Count - 1
-                    all_parameters(i).activated = False
+                    ' Parameters are matched by name. A name in the file that no parameter
+                    ' object has is ignored.
+                    If all_parameters(i).name = elem.Attribute("name").Value Then
+                        all_parameters(i).activated = True
+
+                        ' Int floors the number, so a stored chgtyp of 1.7 becomes 1. min and
+                        ' max are kept as the stored text.
+                        all_parameters(i).change_type = Int(elem.Element("chgtyp").Value)
+                        all_parameters(i).min = elem.Element("min").Value
+                        all_parameters(i).max = elem.Element("max").Value
+                    End If
                 Next
-                For Each elem In doc.Descendants("parameter")
-                    For i = 0 To all_parameters.Count - 1
-                        ' Parameters are matched by name. A name in the file that no parameter
-                        ' object has is ignored.
-                        If all_parameters(i).name = elem.Attribute("name").Value Then
-                            all_parameters(i).activated = True
-
-                            ' Int floors the number, so a stored chgtyp of 1.7 becomes 1. min and
-                            ' max are kept as the stored text.
-                            all_parameters(i).change_type = Int(elem.Element("chgtyp").Value)
-                            all_parameters(i).min = elem.Element("min").Value
-                            all_parameters(i).max = elem.Element("max").Value
-                        End If
-                    Next
-                Next
+            Next
 
 
-                'observations
+            'observations
 
-                'first, initialize all observations to false
-                For i = 0 To all_observations.Count - 1
-                    all_observations(i).activated = False
-                Next
-                Dim observation_count As Integer = doc.Descendants("observation_instance").Count
+            'first, initialize all observations to false
+            For i = 0 To all_observations.Count - 1
+                all_observations(i).activated = False
+            Next
+            Dim observation_count As Integer = doc.Descendants("observation_instance").Count
 
-                If observation_count > 0 Then
-                    Dim count_tot As Integer = 0
-                    For Each elem In doc.Descendants("observation_instance")
+            If observation_count > 0 Then
+                Dim count_tot As Integer = 0
+                For Each elem In doc.Descendants("observation_instance")
 
-                        ' Entries fill observation slots in document order, starting at slot 0,
-                        ' and the saved id attribute is never read. The file must list no more
-                        ' instances than all_observations holds.
-                        all_observations(count_tot).activated = True
-                        all_observations(count_tot).model_component = Int(elem.Element("model_object").Value)
-                        all_observations(count_tot).number = Int(elem.Element("object_number").Value)
-                        all_observations(count_tot).file = elem.Element("obs_file").Value
-                        all_observations(count_tot).observation_type = Int(elem.Element("obs_variable").Value)
+                    ' Entries fill observation slots in document order, starting at slot 0,
+                    ' and the saved id attribute is never read. The file must list no more
+                    ' instances than all_observations holds.
+                    all_observations(count_tot).activated = True
+                    all_observations(count_tot).model_component = Int(elem.Element("model_object").Value)
+                    all_observations(count_tot).number = Int(elem.Element("object_number").Value)
+                    all_observations(count_tot).file = elem.Element("obs_file").Value
+                    all_observations(count_tot).observation_type = Int(elem.Element("obs_variable").Value)
 
-                        count_tot += 1
-
-                    Next
-                    should_have_observations(count_tot)
-                    update_GUI_obs()
-                End If
-
-
-                ' If several settings elements exist, the last one wins. Any missing child element
-                ' makes Element return Nothing and the Value read fails.
-                For Each elem In doc.Descendants("calibration_settings")
-
-                    obj_function = elem.Element("objective_function").Value
-
-                    total_sim_years.Text = elem.Element("total_years_sim").Value
-                    starting_year.Text = elem.Element("starting_year").Value
-                    warmup_years.Text = elem.Element("warm_up").Value
-                    timestep_combo.SelectedIndex = CType(elem.Element("time_step").Value, Int32)
-                    starting_pars.SelectedIndex = CType(elem.Element("starting_pars").Value, Int32)
-                    pertubation_factor.Text = elem.Element("pertubation_factor").Value
-                    number_of_runs.Text = elem.Element("number_of_runs").Value
-                    restart_mechanism.SelectedIndex = CType(elem.Element("restart_mechanism").Value, Int32)
+                    count_tot += 1
 
                 Next
-
-                ' An unknown name, or no calibration_settings element, leaves the objective
-                ' checkboxes as they were.
-                If obj_function = "nse" Then
-                    nse_checkbox.Checked = True
-                    r2_checkbox.Checked = False
-                    rmse_checkbox.Checked = False
-                    pbias_checkbox.Checked = False
-                    mae_checkbox.Checked = False
-                ElseIf obj_function = "r2" Then
-                    nse_checkbox.Checked = False
-                    r2_checkbox.Checked = True
-                    rmse_checkbox.Checked = False
-                    pbias_checkbox.Checked = False
-                    mae_checkbox.Checked = False
-                ElseIf obj_function = "rmse" Then
-                    nse_checkbox.Checked = False
-                    r2_checkbox.Checked = False
-                    rmse_checkbox.Checked = True
-                    pbias_checkbox.Checked = False
-                    mae_checkbox.Checked = False
-                ElseIf obj_function = "pbias" Then
-                    nse_checkbox.Checked = False
-                    r2_checkbox.Checked = False
-                    rmse_checkbox.Checked = False
-                    pbias_checkbox.Checked = True
-                    mae_checkbox.Checked = False
-                ElseIf obj_function = "mae" Then
-                    nse_checkbox.Checked = False
-                    r2_checkbox.Checked = False
-                    rmse_checkbox.Checked = False
-                    pbias_checkbox.Checked = False
-                    mae_checkbox.Checked = True
-                End If
-
-
-                check_active(all_parameters)
-
-                ' Validity is set before the control files are checked. Either missing file clears
-                ' it, so the caller shows the success message only when file.cio and print.prt
-                ' both exist.
-                isvalid_project = True
-
-                save_obs_routine()
-
-                My.Settings.txt_in_out_dir = txtinout_var
-                project_section.PerformClick()
-                add_recent_projects(open_file_prj_name, project_file_path)
+                should_have_observations(count_tot)
                 update_GUI_obs()
-
-                If My.Computer.FileSystem.FileExists(My.Settings.txt_in_out_dir & "\file.cio") Then
-                    file_cio_file = read_text(My.Settings.txt_in_out_dir & "\file.cio")
-                Else
-                    isvalid_project = False
-                    MsgBox("Could not find file.cio", MsgBoxStyle.Critical, "Invalid TxtInOut directory!")
-
-                End If
-
-                If My.Computer.FileSystem.FileExists(My.Settings.txt_in_out_dir & "\print.prt") Then
-                    print_prt_file = read_text(My.Settings.txt_in_out_dir & "\print.prt")
-
-                Else
-                    isvalid_project = False
-                    MsgBox("Could not find print.prt", MsgBoxStyle.Critical, "Invalid TxtInOut directory!")
-                End If
-
-
-            Else
-                show_message("Please, select a valid project file", Screen_Message_Type.OK)
-
             End If
 
 
-        End If
+            ' If several settings elements exist, the last one wins. Any missing child element
+            ' makes Element return Nothing and the Value read fails.
+            For Each elem In doc.Descendants("calibration_settings")
 
+                obj_function = elem.Element("objective_function").Value
+
+                total_sim_years.Text = elem.Element("total_years_sim").Value
+                starting_year.Text = elem.Element("starting_year").Value
+                warmup_years.Text = elem.Element("warm_up").Value
+                timestep_combo.SelectedIndex = CType(elem.Element("time_step").Value, Int32)
+                starting_pars.SelectedIndex = CType(elem.Element("starting_pars").Value, Int32)
+                pertubation_factor.Text = elem.Element("pertubation_factor").Value
+                number_of_runs.Text = elem.Element("number_of_runs").Value
+                restart_mechanism.SelectedIndex = CType(elem.Element("restart_mechanism").Value, Int32)
+
+            Next
+
+            ' An unknown name, or no calibration_settings element, leaves the objective
+            ' checkboxes as they were.
+            If obj_function = "nse" Then
+                nse_checkbox.Checked = True
+                r2_checkbox.Checked = False
+                rmse_checkbox.Checked = False
+                pbias_checkbox.Checked = False
+                mae_checkbox.Checked = False
+            ElseIf obj_function = "r2" Then
+                nse_checkbox.Checked = False
+                r2_checkbox.Checked = True
+                rmse_checkbox.Checked = False
+                pbias_checkbox.Checked = False
+                mae_checkbox.Checked = False
+            ElseIf obj_function = "rmse" Then
+                nse_checkbox.Checked = False
+                r2_checkbox.Checked = False
+                rmse_checkbox.Checked = True
+                pbias_checkbox.Checked = False
+                mae_checkbox.Checked = False
+            ElseIf obj_function = "pbias" Then
+                nse_checkbox.Checked = False
+                r2_checkbox.Checked = False
+                rmse_checkbox.Checked = False
+                pbias_checkbox.Checked = True
+                mae_checkbox.Checked = False
+            ElseIf obj_function = "mae" Then
+                nse_checkbox.Checked = False
+                r2_checkbox.Checked = False
+                rmse_checkbox.Checked = False
+                pbias_checkbox.Checked = False
+                mae_checkbox.Checked = True
+            End If
+
+
+            check_active(all_parameters)
+
+            ' Validity is set before the control files are checked. Either missing file clears
+            ' it, so the caller shows the success message only when file.cio and print.prt
+            ' both exist.
+            isvalid_project = True
+
+            save_obs_routine()
+
+            My.Settings.txt_in_out_dir = txtinout_var
+            project_section.PerformClick()
+            add_recent_projects(open_file_prj_name, project_file_path)
+            update_GUI_obs()
+
+            If My.Computer.FileSystem.FileExists(My.Settings.txt_in_out_dir & "\file.cio") Then
+                file_cio_file = read_text(My.Settings.txt_in_out_dir & "\file.cio")
+            Else
+                isvalid_project = False
+                MsgBox("Could not find file.cio", MsgBoxStyle.Critical, "Invalid TxtInOut directory!")
+
+            End If
+
+            If My.Computer.FileSystem.FileExists(My.Settings.txt_in_out_dir & "\print.prt") Then
+                print_prt_file = read_text(My.Settings.txt_in_out_dir & "\print.prt")
+
+            Else
+                isvalid_project = False
+                MsgBox("Could not find print.prt", MsgBoxStyle.Critical, "Invalid TxtInOut directory!")
+            End If
+
+
+        Else
+            show_message("Please, select a valid project file", Screen_Message_Type.OK)
+
+        End If
     End Sub
     ''' <summary>
     ''' Puts the project at the top of the recent list as "name,path". An entry for the same project

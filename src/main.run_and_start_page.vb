@@ -1,7 +1,5 @@
 Imports System.Globalization
-Imports System.IO
 Imports System.Text
-Imports System.Threading
 Imports System.Windows.Forms.DataVisualization.Charting
 
 Partial Public Class main
@@ -135,7 +133,7 @@ Partial Public Class main
             ' LF. The first piece is taken as a header and the last as the empty piece after the
             ' final line break: a header plus 3 data lines plus a trailing break gives 5 pieces,
             ' so 3 calibrations at indexes 1 to 3.
-            Dim data_array() As String = CStr(read_text(My.Settings.txt_in_out_dir & "\tmp.ipt")).Split(vbCr)
+            Dim data_array() As String = read_text(My.Settings.txt_in_out_dir & "\tmp.ipt").Split(vbCr)
             Dim num_of_calibrations As Integer = data_array.Count - 2
 
             ' Sized n + 1 and filled from index 1, so counter never passes n. Index 0 holds only

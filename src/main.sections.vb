@@ -1,4 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.IO
 
 Partial Public Class main
@@ -59,10 +58,9 @@ Partial Public Class main
     ''' There is no Try here, so a missing or unreadable file raises its exception to the caller,
     ''' unlike write_to.
     ''' </summary>
-    Function read_text(ByVal file_name)
+    Function read_text(ByVal file_name) As String
         'this is a universal function for reading files and returning them as a string
-        Dim text = My.Computer.FileSystem.ReadAllText(file_name)
-        Return text
+        Return My.Computer.FileSystem.ReadAllText(file_name)
 
     End Function
 

@@ -1,6 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Partial Public Class main
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,5 @@
 Imports Microsoft.VisualBasic
 Imports System
-Imports System.IO.Path
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class main
