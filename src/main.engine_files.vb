@@ -33,12 +33,6 @@ Partial Public Class main
 
         Create_directory(My.Settings.txt_in_out_dir)
         write_to(My.Settings.txt_in_out_dir & "\parameters.cal", output)
-        For o = 0 To all_observations.Count - 1
-            If all_observations(o).activated = True Then
-                If Not all_observations(o).file = "" Then
-                End If
-            End If
-        Next
 
         'WRITE TIME.SIM
         Dim timeSim_text As String = "time.sim: written by " & My.Settings.title_bar_text & My.Settings.version & vbNewLine &

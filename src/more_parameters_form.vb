@@ -88,7 +88,7 @@ Public Class more_parameters_form
                 If main.all_parameters(i).name = par_name_combobox.SelectedItem Then
                     main.all_parameters(i).activated = True
                     ' Index 0 is stored as Percent and 1 as Absolute, the order
-                    ' get_change_type_code decodes.
+                    ' get_change_type_name decodes.
                     main.all_parameters(i).change_type = change_type_combo.SelectedIndex
                     ' Val reads only the leading number, using "." as the decimal point. "12abc"
                     ' gives 12, and blank or non-numeric text gives 0.
@@ -101,8 +101,8 @@ Public Class more_parameters_form
         End If
         Call load_data_routine()
 
-        ' activate_deactivate stays False while the main window's checkboxes are cleared and rechecked. It
-        ' must be True again before the save below.
+        ' activate_deactivate stays False while the main window's checkboxes are cleared and
+        ' rechecked. It must be True again before the save below.
         main.activate_deactivate = False
         main.uncheck_all_pars()
         For i = 0 To main.all_parameters.Count - 1
@@ -184,14 +184,14 @@ Public Class more_parameters_form
 
         For table_i = 0 To main.all_parameters.Count - 1
             If main.all_parameters(table_i).activated = True Then
-                Dim newr As DataRow = dt.NewRow()
+                Dim new_row As DataRow = dt.NewRow()
 
-                newr("Parameter") = main.all_parameters(table_i).name
-                newr("Change Type") = get_change_type_code(main.all_parameters(table_i))
-                newr("Min") = main.all_parameters(table_i).min
-                newr("Max") = main.all_parameters(table_i).max
+                new_row("Parameter") = main.all_parameters(table_i).name
+                new_row("Change Type") = get_change_type_name(main.all_parameters(table_i))
+                new_row("Min") = main.all_parameters(table_i).min
+                new_row("Max") = main.all_parameters(table_i).max
 
-                dt.Rows.Add(newr)
+                dt.Rows.Add(new_row)
             End If
 
         Next
@@ -206,7 +206,7 @@ Public Class more_parameters_form
     ''' param is untyped, so change_type is late-bound. Values other than 0 or 1 give an empty
     ''' string.
     ''' </summary>
-    Private Function get_change_type_code(ByVal param) As Object
+    Private Function get_change_type_name(ByVal param) As Object
         Dim result As String = ""
         If param.change_type = 0 Then
             result = "Percent"

@@ -8,8 +8,6 @@ Public Class set_new_txt
         End If
         main.Show()
         Me.Close()
-
-        Exit Sub
     End Sub
 
     Private Sub browse_Click(sender As System.Object, e As System.EventArgs) Handles browse.Click
@@ -21,8 +19,6 @@ Public Class set_new_txt
             My.Settings.txt_in_out_dir = Folder_Selection.SelectedPath
 
         End If
-
-        Exit Sub
     End Sub
 
     Private Sub set_new_txt_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -33,7 +29,5 @@ Public Class set_new_txt
 
         main.Show()
         main.update_GUI_pars()
-
-        Exit Sub
     End Sub
 End Class

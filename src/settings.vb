@@ -148,8 +148,6 @@ Public Class settings
         main.side_accent.BackColor = main.accent_colour
 
         Me.Close()
-
-        Exit Sub
     End Sub
 
 
