@@ -102,22 +102,21 @@ Partial Public Class main
         text = text & obs_types & vbNewLine & _
         "Statistics (as Objective Functions): '1=1-NS', '2=BIAS','3=RMSE','4=R2','5=MSE'" & vbNewLine
 
-        Dim stat_txt As String
-        stat_txt = ""
+        Dim stat_txt As String = ""
 
         ' Later checks override earlier ones, so if several statistics are ticked the priority is
-        ' mae, pbias, rmse, r2, then nse. If none is ticked, cs stays 0. The chosen code is
+        ' mae, pbias, rmse, r2, then nse. If none is ticked, stat_code stays 0. The chosen code is
         ' written for every active observation.
-        Dim cs As Integer
-        If nse = True Then cs = 1
-        If r2 = True Then cs = 4
-        If rmse = True Then cs = 3
-        If pbias = True Then cs = 2
-        If mae = True Then cs = 5
+        Dim stat_code As Integer
+        If nse = True Then stat_code = 1
+        If r2 = True Then stat_code = 4
+        If rmse = True Then stat_code = 3
+        If pbias = True Then stat_code = 2
+        If mae = True Then stat_code = 5
 
         For o = 0 To all_observations.Count - 1
             If all_observations(o).activated = True Then
-                stat_txt &= cs.ToString.PadRight(4)
+                stat_txt &= stat_code.ToString.PadRight(4)
             End If
         Next
 
@@ -134,9 +133,9 @@ Partial Public Class main
 
         text = text & weights_txt & vbNewLine &
        "Warmup Years" & vbNewLine & _
-        warmup_years.Text.ToString & vbNewLine _
+        warmup_years.Text & vbNewLine _
         & "Total Simulation Period" & vbNewLine _
-        & starting_year.Text.ToString & " 01 01" & vbNewLine _
+        & starting_year.Text & " 01 01" & vbNewLine _
         & (Int(starting_year.Text) + Int(total_sim_years.Text) - 1).ToString & " 12 31" & vbNewLine
 
         text = text & "Apply Constraints (1 = YES, 0 = NO) for (1)DENITRIFICATION, (2) NO3 LEACHED, (3) P LEACHED, and (4) SSQ/(SQ+SSQ) NO3 Yield" & vbNewLine & _
@@ -179,7 +178,7 @@ Partial Public Class main
 
                 ' "1/1/yyyy" matches the d/M/yyyy format only when the year has four digits;
                 ' otherwise ParseExact throws.
-                Dim act_year As DateTime = DateTime.ParseExact("1/1/" & index.ToString, formats, System.Globalization.DateTimeFormatInfo.InvariantInfo, Globalization.DateTimeStyles.None)
+                Dim current_date As DateTime = DateTime.ParseExact("1/1/" & index.ToString, formats, System.Globalization.DateTimeFormatInfo.InvariantInfo, Globalization.DateTimeStyles.None)
 
                 Dim end_day As DateTime
                 If iprchar = "Day" Then
@@ -195,30 +194,30 @@ Partial Public Class main
 
                 ' The end date itself is included, because a difference of zero days still runs
                 ' the loop.
-                Do While Int(end_day.Subtract(act_year).TotalDays) >= 0
+                Do While Int(end_day.Subtract(current_date).TotalDays) >= 0
                     ' This lets the status label repaint during what can be a loop of thousands of
                     ' rows.
                     Application.DoEvents()
                     ' Keys are matched against DateTime.ToString, which follows the current
                     ' culture and includes the time. Keys stored in any other form leave every row
                     ' at -99.
-                    If all_observations(m).flow_ts.ContainsKey(act_year.ToString) Then
-                        Dim curr_flow As Double = Val(all_observations(m).flow_ts.item(act_year.ToString))
+                    If all_observations(m).flow_ts.ContainsKey(current_date.ToString) Then
+                        Dim curr_flow As Double = Val(all_observations(m).flow_ts.item(current_date.ToString))
                         ' Negative flows are written as -99, the same marker used for every
                         ' unobserved column.
                         If curr_flow < 0 Then curr_flow = -99
-                        obs_str &= act_year.Year.ToString & vbTab & act_year.Month.ToString.PadLeft(2) & vbTab & act_year.Day.ToString.PadLeft(2) & vbTab & curr_flow.ToString.PadLeft(6) & "  -99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbNewLine
+                        obs_str &= current_date.Year.ToString & vbTab & current_date.Month.ToString.PadLeft(2) & vbTab & current_date.Day.ToString.PadLeft(2) & vbTab & curr_flow.ToString.PadLeft(6) & "  -99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbNewLine
                     Else
-                        obs_str &= act_year.Year.ToString & vbTab & act_year.Month.ToString.PadLeft(2) & vbTab & act_year.Day.ToString.PadLeft(2) & vbTab & "-99".PadLeft(6) & "  -99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbNewLine
+                        obs_str &= current_date.Year.ToString & vbTab & current_date.Month.ToString.PadLeft(2) & vbTab & current_date.Day.ToString.PadLeft(2) & vbTab & "-99".PadLeft(6) & "  -99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbTab & "-99" & vbNewLine
                     End If
                     If iprchar = "Day" Then
-                        act_year = act_year.AddDays(1)
+                        current_date = current_date.AddDays(1)
                     Else
-                        act_year = act_year.AddMonths(1)
+                        current_date = current_date.AddMonths(1)
                     End If
 
 
-                    status_message.Text = "remaining: " & (-DateDiff(DateInterval.Day, end_day, act_year)).ToString
+                    status_message.Text = "remaining: " & (-DateDiff(DateInterval.Day, end_day, current_date)).ToString
                 Loop
                 write_to(My.Settings.txt_in_out_dir & "\IPEAT_Obs" & iprchar & all_observations(m).number.ToString & ".set", obs_text & obs_str)
             End If
